@@ -1,0 +1,55 @@
+Partial Class Designer
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents GroupCheck As GroupBox
+    Friend WithEvents CBAUX2 As CheckBox
+    Friend WithEvents CBAUX1 As CheckBox
+    Friend WithEvents CBROLL As CheckBox
+    Friend WithEvents CBPITCH As CheckBox
+    Friend WithEvents CBDATETIME As CheckBox
+    Friend WithEvents CBGPSLAT As CheckBox
+    Friend WithEvents CBGPSLON As CheckBox
+    Friend WithEvents CBRSSI As CheckBox
+    Friend WithEvents CBSAT As CheckBox
+    Friend WithEvents CBAUTOPILOT As CheckBox
+    Friend WithEvents CBTIMER As CheckBox
+    Friend WithEvents CBPWRSTATE As CheckBox
+    Friend WithEvents CBSPEED As CheckBox
+    Friend WithEvents CBSPEEDH As CheckBox
+    Friend WithEvents CBWAYP As CheckBox
+    Friend WithEvents CBPWRAMP As CheckBox
+    Friend WithEvents CBPWRMAH As CheckBox
+    Friend WithEvents CBVOSD As CheckBox
+    Friend WithEvents CBVPWR As CheckBox
+    Friend WithEvents CBCOMPASS As CheckBox
+    Friend WithEvents CBBACK As CheckBox
+    Friend WithEvents CBALT As CheckBox
+    Friend WithEvents CBALTH As CheckBox
+    Friend WithEvents CBDIST As CheckBox
+    Friend WithEvents CBSCALER As CheckBox
+    Friend WithEvents CBSCALEL As CheckBox
+    Friend WithEvents GroupProp As GroupBox
+    Friend WithEvents CheckBox0 As CheckBox
+    Friend WithEvents CheckBox11 As CheckBox
+    Friend WithEvents CheckBox10 As CheckBox
+    Friend WithEvents CheckBox9 As CheckBox
+    Friend WithEvents CheckBox8 As CheckBox
+    Friend WithEvents CheckBox7 As CheckBox
+    Friend WithEvents CheckBox6 As CheckBox
+    Friend WithEvents CheckBox5 As CheckBox
+    Friend WithEvents CheckBox4 As CheckBox
+    Friend WithEvents CheckBox3 As CheckBox
+    Friend WithEvents CheckBox2 As CheckBox
+    Friend WithEvents CheckBox1 As CheckBox
+    Friend WithEvents CBCENTER As CheckBox
+    Friend WithEvents CBVARIOT As CheckBox
+    Friend WithEvents CBVARIOG As CheckBox
+    Friend WithEvents SerialPort1 As IO.Ports.SerialPort
+    Friend WithEvents XYCENTER As OSDControl
+    Friend WithEvents XYSCALER As OSDControl
+    Friend WithEvents XYSCALEL As OSDControl
+    Friend WithEvents XYSPEED As OSDControl
+    Friend WithEvents XYALT As OSDControl
+    Friend WithEvents XYPWRAMP As OSDControl
+    Friend WithEvents XYVPWR As OSDControl
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Layout lives in the designer file; this half adds no behavior.
+''' </summary>
+Public Class Form1
+
+End Class
