@@ -72,8 +72,6 @@ Partial Public Class Designer
 		If ctrl.Top + ctrl.Height < MaxY Then Else ctrl.Top = MaxY - ctrl.Height
 	End Sub
 
-	Const Osd_dx = 399 : Const Osd_dy = 250 ' default Osd size
-	Const MaxX = 576 : Const MaxY = 500
 
 	Private Sub Designer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		unselect()

@@ -5,8 +5,6 @@ Imports System.Xml
 Partial Public Class Designer
     Inherits System.Windows.Forms.UserControl
 
-    Const MaxX = 576 'max ccd resolution
-    Const MaxY = 500 'max ccd resolution
     'Menu
 
     Public Sub ParseXML(ByVal xmld As XmlDocument)

@@ -11,8 +11,6 @@ Partial Public Class Designer
     ''' <summary>
     ''' 576 by 500 is the design area; centered positions use half of each, 288 and 250.
     ''' </summary>
-    Private Const MaxX As Integer = 576
-    Private Const MaxY As Integer = 500
 
     Public Sub SelectControl(ByVal sel As Control)
         Dim ctl As Control

@@ -71,7 +71,7 @@ Partial Public Class Part_Sleeve
         Dim curSliceV As Object = Math.Max(w, h)
         For i = 0 To segNum.value - 1
 
-            Dim s As Part_Sleeve.SleeveSegment
+            Dim s As SleeveSegment
             s = DirectCast(items(i), SleeveSegment)
 
             x += s.offsetx.value
@@ -187,7 +187,7 @@ Partial Public Class Part_Sleeve
         Dim xmax As Double = 0
 
         For i = 0 To segNum.value - 1
-            Dim s As Part_Sleeve.SleeveSegment
+            Dim s As SleeveSegment
             s = DirectCast(items(i), SleeveSegment)
 
             ' Holds the negated sum of the active segments' x offsets.

@@ -25,22 +25,22 @@ Public Class PropTable
         Locale = System.Globalization.CultureInfo.InvariantCulture
         Dim column As DataColumn = Columns.Add()
         column.ColumnName = "Name"
-        column.DataType = Type.GetType("System.String")
+        column.DataType = System.Type.GetType("System.String")
         column = Columns.Add()
         column.ColumnName = "Value"
-        column.DataType = Type.GetType("System.String")
+        column.DataType = System.Type.GetType("System.String")
         column = Columns.Add()
         column.ColumnName = "type"
-        column.DataType = Type.GetType("System.String")
+        column.DataType = System.Type.GetType("System.String")
         column = Columns.Add()
         column.ColumnName = "min"
-        column.DataType = Type.GetType("System.Int32")
+        column.DataType = System.Type.GetType("System.Int32")
         column = Columns.Add()
         column.ColumnName = "max"
-        column.DataType = Type.GetType("System.Int32")
+        column.DataType = System.Type.GetType("System.Int32")
         column = Columns.Add()
         column.ColumnName = "list"
-        column.DataType = Type.GetType("System.String")
+        column.DataType = System.Type.GetType("System.String")
         ' Must stay the first row because NameOnList reads Rows(0).
         AddProperty("Name", "", 30)
         Addlabel(TableName & "---------------------")
