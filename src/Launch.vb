@@ -10,9 +10,11 @@ Module Launch
             north.x = 1.0
             ' These rotations compose onto whatever the matrix already holds, so it must start as
             ' identity for the angles to be absolute. Its columns must be set, or this throws.
+            ' Heading is taken off first, then pitch, then roll, the order GetEarthPRH_FromVehicle
+            ' reads them back in.
+            .vehicle.matrix.RotateOZ(-heading)
             .vehicle.matrix.RotateOY(-pitch)
             .vehicle.matrix.RotateOX(-roll)
-            .vehicle.matrix.RotateOZ(-heading)
 
             .vehicleAngle.pitch = pitch
             .vehicleAngle.roll = roll

@@ -259,7 +259,7 @@ Partial Public Class SymulatorUDP
         ' storeBase counts down once per packet, so a value of 4 sets bit 0x2 on four packets in a
         ' row. The map marker is added only on the last of them, when the count is 1.
         If dataManager.connected And dataManager.storeBase > 0 Then
-            If dataManager.storeBase = 1 Then WebBrowser1.Document.InvokeScript("AddBase", New [Object]() {dataManager.long_gc_deg.Value, dataManager.lat_gc_deg.Value, False})
+            If dataManager.storeBase = 1 And ready Then WebBrowser1.Document.InvokeScript("AddBase", New [Object]() {dataManager.long_gc_deg.Value, dataManager.lat_gc_deg.Value, False})
             stat = stat Or &H2
         End If
         send.AddU8(dt * 1000.0)
@@ -284,6 +284,7 @@ Partial Public Class SymulatorUDP
     Public Sub Save()
         If Not loaded Or Me.WebBrowser1 Is Nothing Then Exit Sub
 
+        If ready Then
         ClearPath()
 
         Dim syLon As Double = CType(WebBrowser1.Document.InvokeScript("CenterLon"), Double)
@@ -294,6 +295,7 @@ Partial Public Class SymulatorUDP
             My.Settings.syZoom = SyZoom
             My.Settings.syLatitude = SyLat
             My.Settings.syLongitude = syLon
+        End If
         End If
         My.Settings.vehicleFile = scriptFilename
         My.Settings.Save()
@@ -347,7 +349,7 @@ Partial Public Class SymulatorUDP
 
     Public Sub AddToPath(lon As Double, lat As Double, head As Integer)
         ' The map script takes latitude before longitude.
-        Me.WebBrowser1.Document.InvokeScript("AddToPath", New [Object]() {lat, lon, head})
+        If ready Then Me.WebBrowser1.Document.InvokeScript("AddToPath", New [Object]() {lat, lon, head})
     End Sub
 
 #End Region
@@ -492,6 +494,13 @@ Partial Public Class SymulatorUDP
     ''' the viewer is started from the program folder, then from the configured path; failures are
     ''' ignored.
     ''' </summary>
+    <DllImport("user32.dll")>
+    Private Shared Function ShowWindowAsync(hWnd As HandleRef, nCmdShow As Integer) As Boolean
+    End Function
+    <DllImport("user32.dll")>
+    Private Shared Function SetForegroundWindow(hWnd As IntPtr) As Boolean
+    End Function
+
     Public Sub ActivateViewer()
         Dim processes As System.Diagnostics.Process() = System.Diagnostics.Process.GetProcesses()
         For Each p As System.Diagnostics.Process In processes
@@ -534,11 +543,12 @@ Partial Public Class SymulatorUDP
 
         SetlanuchGPSpos()
 
-        WebBrowser1.Document.InvokeScript("ClearPath")
+        If ready Then WebBrowser1.Document.InvokeScript("ClearPath")
 
         If Not dataManager.Initialised() Then
-            Dim syLon As Double = CType(WebBrowser1.Document.InvokeScript("CenterLon"), Double)
-            Dim SyLat As Double = CType(WebBrowser1.Document.InvokeScript("CenterLat"), Double)
+            ' Before the map page is ready its centre is the one it will open on.
+            Dim syLon As Double = If(ready, CType(WebBrowser1.Document.InvokeScript("CenterLon"), Double), InitialLongitude)
+            Dim SyLat As Double = If(ready, CType(WebBrowser1.Document.InvokeScript("CenterLat"), Double), InitialLatitude)
             ' Launch coordinates are used only when both are non-zero; otherwise the map centre is
             ' used.
             If LaunchLonDeg.Value <> 0 And LaunchLatDeg.Value <> 0 Then
@@ -564,6 +574,8 @@ Partial Public Class SymulatorUDP
                 dataManager = Nothing
                 Exit Sub
             End If
+            ' The debug tab's grid shows what the physics logs from here on.
+            forcesAndMomentums.InitDataLog(DataLog)
 
 
             AirplaneData.sim.friction = CType(Me.LaunchFriction.Value, Double)

@@ -258,6 +258,8 @@ Partial Public Class SymulatorUDP
                         numWindGust.Value = value
                     Case "ThermMax"
                         numThermMax.Value = value
+                    Case "ThermDiam"
+                        numThermDiam.Value = value
                     Case Else
 
                 End Select
@@ -344,6 +346,7 @@ Partial Public Class SymulatorUDP
         AddLaunchToXML(doc, root, "WindFrom", numWindFrom.Value.ToString)
         AddLaunchToXML(doc, root, "WindGust", numWindGust.Value.ToString)
         AddLaunchToXML(doc, root, "ThermMax", numThermMax.Value.ToString)
+        AddLaunchToXML(doc, root, "ThermDiam", numThermDiam.Value.ToString)
 
         doc.Save(filename)
         My.Settings.LaunchFile = filename
@@ -362,15 +365,15 @@ Partial Public Class SymulatorUDP
         ' it are ignored.
         If (Me.Cursor = Cursors.Cross) Then
             Me.Cursor = Cursors.Arrow
-            WebBrowser1.Document.InvokeScript("SetCursor", args:=New Object() {"default"})
+            If ready Then WebBrowser1.Document.InvokeScript("SetCursor", args:=New Object() {"default"})
             LaunchLatDeg.Value = lat
             LaunchLonDeg.Value = lng
-            WebBrowser1.Document.InvokeScript("AddBase", args:=New Object() {lng, lat, False})
+            If ready Then WebBrowser1.Document.InvokeScript("AddBase", args:=New Object() {lng, lat, False})
         End If
     End Sub
 
     Private Sub BtnFromMap_Click(sender As Object, e As EventArgs) Handles BtnFromMap.Click
         Me.Cursor = Cursors.Cross
-        WebBrowser1.Document.InvokeScript("SetCursor", args:=New Object() {"crosshair"})
+        If ready Then WebBrowser1.Document.InvokeScript("SetCursor", args:=New Object() {"crosshair"})
     End Sub
 End Class

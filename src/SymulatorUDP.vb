@@ -94,6 +94,20 @@ Partial Public Class SymulatorUDP
     Dim IE11 As Object = Nothing
     Dim updCnt As Integer = 0
 
+    ' Autopilot state and servo pulses (us) read by ExchangeData.
+    Dim apMode, naviMode, naviStep As Integer
+    Dim ail1PPM, ail2PPM, elevPPM, ruddPPM As Integer
+    Dim thr0PPM, thr1PPM, thr2PPM, thr3PPM, thr4PPM, thr5PPM, thr6PPM, thr7PPM As Integer
+    Dim naviCourseDiff As Integer
+    Dim dataUpdateTime As Double        ' s
+    Dim ms_t0, ms_t2 As Double          ' ms
+    Dim buddyLon, buddyLat As Double
+    Dim buddyAlt, buddyTim As Integer
+    ' Metres and degrees: latitude as AirplaneData's scale, longitude set for the launch latitude.
+    Private Const lat_m2deg As Double = 0.000009
+    Private Const lat_deg2m As Double = 1 / lat_m2deg
+    Dim lon_deg2m, lon_m2deg As Double
+
     ''' <summary>
     ''' Every conversion returns its Double boxed as Object.
     ''' </summary>
@@ -200,6 +214,7 @@ Partial Public Class SymulatorUDP
     ''' </summary>
     Private Sub WebBrowser1_DocumentCompleted(sender As Object, e As WebBrowserDocumentCompletedEventArgs) Handles WebBrowser1.DocumentCompleted
         If Not ready Then
+            ready = True
             WebBrowser1.ScriptErrorsSuppressed = Not MainForm.Registered()
             WebBrowser1.Document.InvokeScript("Initialize", New Object() {InitialZoom, InitialLatitude, InitialLongitude, CInt(InitialMapType)})
             ' ClearPath runs after Initialize because it calls Center, which reads the map centre
@@ -219,10 +234,12 @@ Partial Public Class SymulatorUDP
     ''' latitude.
     ''' </summary>
     Public Sub Center()
+        If Not ready Then Exit Sub
         curlon = CDbl(WebBrowser1.Document.InvokeScript("CenterLon"))
         curlat = CDbl(WebBrowser1.Document.InvokeScript("CenterLat"))
         thermLon = curlon
         thermlat = curlat
+        thermDiam = CInt(numThermDiam.Value)
         WebBrowser1.Document.InvokeScript("SetThermal", New Object() {thermDiam, thermlat, thermLon, False})
         SetUnits(curlat)
 

@@ -114,7 +114,7 @@ Public Class UDPDataManager
         sim.vehicle = LoadVehicleFile(script, partList)
 
         If sim.vehicle Is Nothing Then
-            sim = Nothing
+            Close()
             Return False
         End If
 
@@ -205,7 +205,6 @@ Public Class UDPDataManager
 
     Const inputport = 6103
     Const outputport = 6102
-    Const broadcastAddress = "255.255.255.255"
     Dim receivingClient As UdpClient
     Dim sendingClient As UdpClient
     Dim receivingThread As Thread
@@ -219,7 +218,8 @@ Public Class UDPDataManager
 
     Private Sub InitializeSender()
         Try
-            sendingClient = New UdpClient(broadcastAddress, outputport)
+            ' The viewer's address is a setting; its shipped value is this machine.
+            sendingClient = New UdpClient(My.Settings.viewerAddress, outputport)
             sendingClient.EnableBroadcast = True
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -330,6 +330,7 @@ Public Class UDPDataManager
 
     Public Sub Close()
         sim = Nothing
+        If sendingClient IsNot Nothing Then sendingClient.Close()
     End Sub
 
     Function Initialised() As Boolean

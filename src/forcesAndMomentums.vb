@@ -248,6 +248,8 @@ Module forcesAndMomentums
         deltaAngle.pitch = airplane.rotationSpeed.pitch * dt
         deltaAngle.roll = airplane.rotationSpeed.roll * dt
         deltaAngle.yaw = airplane.rotationSpeed.yaw * dt
+        ' The vectors turn in the matrix's order: roll, then pitch, then yaw.
+        deltaAngle.sequence = "RPY"
 
         ' The body turned by +delta, so the matrix and the vehicle-frame vectors below turn by
         ' -delta to keep pointing the same way in earth axes.

@@ -244,6 +244,18 @@ Namespace My
                 Me("pathLaunch") = value
             End Set
         End Property
+
+        <Global.System.Configuration.UserScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("127.0.0.1")> _
+        Public Property viewerAddress() As String
+            Get
+                Return CType(Me("viewerAddress"), String)
+            End Get
+            Set(ByVal value As String)
+                Me("viewerAddress") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
