@@ -91,6 +91,7 @@ Public Class ObstacleDlg
             TxName.Visible = False
             NameLabel.Visible = False
         End If
+        LockName()
     End Sub
 
 End Class

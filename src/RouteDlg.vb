@@ -21,6 +21,7 @@ Public Class RouteDlg
         If (radius < RadNum.Minimum) Then radius = CInt(RadNum.Minimum)
         If (radius > RadNum.Maximum) Then radius = CInt(RadNum.Maximum)
         RadNum.Value = radius
+        TxName.Text = name
     End Sub
     Private Sub RouteDlg_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 

@@ -24,6 +24,7 @@ Public Class RouteSaveOSD
     Private Sub Remove_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Remove.Click
         If ListBox1.SelectedIndex < 0 Then
             MessageBox.Show("Select route on list to remove!")
+            Exit Sub
         End If
         ' Abort replaces the button's designed Cancel result, so callers can tell removal from
         ' cancelling.

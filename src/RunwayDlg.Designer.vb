@@ -220,6 +220,7 @@ Partial Class RunwayDlg
         '
         'NumGlideslope
         '
+        Me.NumGlideslope.DecimalPlaces = 1
         Me.NumGlideslope.Location = New System.Drawing.Point(111, 93)
         Me.NumGlideslope.Maximum = New Decimal(New Integer() {12, 0, 0, 0})
         Me.NumGlideslope.Minimum = New Decimal(New Integer() {2, 0, 0, 0})

@@ -32,9 +32,9 @@ Public Class RunwayDlg
         If v > NumCourse.Maximum Then v = NumCourse.Maximum
         NumCourse.Value = v
     End Sub
-    Public Sub RSlope(v As Integer)
-        ' The slope arrives in tenths of a degree, matching runwaySlope10. Integer division here
-        ' rounds half to even, so 25 becomes 2 and 35 becomes 4.
+    Public Sub RSlope(v As Decimal)
+        ' The slope arrives in tenths of a degree, matching runwaySlope10, and keeps them: 25 becomes
+        ' 2.5.
         v /= 10
         If v < NumGlideslope.Minimum Then v = NumGlideslope.Minimum
         If v > NumGlideslope.Maximum Then v = NumGlideslope.Maximum
