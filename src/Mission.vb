@@ -8,81 +8,85 @@ Public Class Mission
 
     ' A dialog closed with OK keeps its values, No deletes the item, anything else changes nothing.
     Public Sub Edit(r As MissionRoute)
-        Dim dlg As New RouteDlg
-        If items.Contains(r) Then dlg.SetParams(r.alt, r.radius, r.name)
-        dlg.VertNum.Value = r.points.Count
-        dlg.RouteLen.Value = r.Length()
-        Select Case dlg.ShowDialog(Me)
-            Case DialogResult.OK
-                r.alt = dlg.AltNum.Value
-                r.radius = dlg.RadNum.Value
-                r.name = dlg.TxName.Text
-                Keep(r)
-            Case DialogResult.No
-                Delete(r)
-        End Select
+        Using dlg As New RouteDlg
+            If items.Contains(r) Then dlg.SetParams(r.alt, r.radius, r.name)
+            dlg.VertNum.Value = r.points.Count
+            dlg.RouteLen.Value = r.Length()
+            Select Case dlg.ShowDialog(Me)
+                Case DialogResult.OK
+                    r.alt = dlg.AltNum.Value
+                    r.radius = dlg.RadNum.Value
+                    r.name = dlg.TxName.Text
+                    Keep(r)
+                Case DialogResult.No
+                    Delete(r)
+            End Select
+        End Using
     End Sub
 
     Public Sub Edit(r As MissionRunway)
         Dim i As Integer = r.nr - 1
         Dim old() As Integer = {Map.runwayCourse(i), Map.runwayDl(i), Map.runwayDw(i), Map.runwaySlope10(i)}
-        Dim dlg As New RunwayDlg
-        dlg.TxNR.Text = r.nr.ToString()
-        If items.Contains(r) Then
-            dlg.TxName.Text = r.name
-            dlg.alt = r.alt
-            dlg.CbBaseLevel.Checked = r.baseLevel
-            dlg.RCourse(old(0))
-            dlg.RLenght(old(1))
-            dlg.RWidth(old(2))
-            dlg.RSlope(old(3))
-        End If
-        ' From here on the dialog previews its values in Map.
-        dlg.ctrl = Map
-        Map.SetRunway(r.nr)
-        Select Case dlg.ShowDialog(Me)
-            Case DialogResult.OK
-                SetRunway(r.nr, {dlg.NumCourse.Value, dlg.NumLength.Value, dlg.NumWidth.Value, dlg.NumGlideslope.Value * 10})
-                r.name = dlg.TxName.Text
-                r.alt = dlg.alt
-                r.baseLevel = dlg.CbBaseLevel.Checked
-                Keep(r)
-            Case DialogResult.No
-                Delete(r)
-            Case Else
-                SetRunway(r.nr, old)
-        End Select
+        Using dlg As New RunwayDlg
+            dlg.TxNR.Text = r.nr.ToString()
+            If items.Contains(r) Then
+                dlg.TxName.Text = r.name
+                dlg.alt = r.alt
+                dlg.CbBaseLevel.Checked = r.baseLevel
+                dlg.RCourse(old(0))
+                dlg.RLenght(old(1))
+                dlg.RWidth(old(2))
+                dlg.RSlope(old(3))
+            End If
+            ' From here on the dialog previews its values in Map.
+            dlg.ctrl = Map
+            Map.SetRunway(r.nr)
+            Select Case dlg.ShowDialog(Me)
+                Case DialogResult.OK
+                    SetRunway(r.nr, {dlg.NumCourse.Value, dlg.NumLength.Value, dlg.NumWidth.Value, dlg.NumGlideslope.Value * 10})
+                    r.name = dlg.TxName.Text
+                    r.alt = dlg.alt
+                    r.baseLevel = dlg.CbBaseLevel.Checked
+                    Keep(r)
+                Case DialogResult.No
+                    Delete(r)
+                Case Else
+                    SetRunway(r.nr, old)
+            End Select
+        End Using
     End Sub
 
     Public Sub Edit(o As MissionObstacle)
-        Dim dlg As New ObstacleDlg
-        If items.Contains(o) Then
-            dlg.SetParams(o.alt, o.radius, o.type)
-            dlg.TxName.Text = o.name
-        End If
-        Select Case dlg.ShowDialog(Me)
-            Case DialogResult.OK
-                o.alt = dlg.AltNum.Value
-                o.radius = dlg.RadNum.Value
-                o.type = dlg.TypeCb.SelectedIndex
-                ' Only a line (route) has a name.
-                o.name = If(o.type = 5, dlg.TxName.Text, "")
-                Keep(o)
-            Case DialogResult.No
-                Delete(o)
-        End Select
+        Using dlg As New ObstacleDlg
+            If items.Contains(o) Then
+                dlg.SetParams(o.alt, o.radius, o.type)
+                dlg.TxName.Text = o.name
+            End If
+            Select Case dlg.ShowDialog(Me)
+                Case DialogResult.OK
+                    o.alt = dlg.AltNum.Value
+                    o.radius = dlg.RadNum.Value
+                    o.type = dlg.TypeCb.SelectedIndex
+                    ' Only a line (route) has a name.
+                    o.name = If(o.type = 5, dlg.TxName.Text, "")
+                    Keep(o)
+                Case DialogResult.No
+                    Delete(o)
+            End Select
+        End Using
     End Sub
 
     Public Sub Edit(w As MissionWaypoint)
-        Dim dlg As New WpDialog
-        dlg.OrderNr.SelectedIndex = w.order
-        dlg.Altitude.SelectedIndex = w.alt
-        If dlg.ShowDialog(Me) = DialogResult.OK Then
-            w.order = dlg.OrderNr.SelectedIndex
-            w.alt = dlg.Altitude.SelectedIndex
-            w.altText = dlg.Altitude.Text
-            Keep(w)
-        End If
+        Using dlg As New WpDialog
+            dlg.OrderNr.SelectedIndex = w.order
+            dlg.Altitude.SelectedIndex = w.alt
+            If dlg.ShowDialog(Me) = DialogResult.OK Then
+                w.order = dlg.OrderNr.SelectedIndex
+                w.alt = dlg.Altitude.SelectedIndex
+                w.altText = dlg.Altitude.Text
+                Keep(w)
+            End If
+        End Using
     End Sub
 
     Public Sub Delete(item As Object)
