@@ -48,6 +48,12 @@ Public Class HID_connector
     Public api1_err As String
     Public api1_l0, api1_l1, api1_l2, api1_l3, api1_l4, api1_l5, api1_l6, api1_l7, api1_l8, api1_l9 As Long
 
+    ' The USB vendor id and the product id of each device, as callers pass them to Initialise.
+    Public Const VENDOR_ID As Integer = &H483
+    Public Const PRODUCT_ID_OSD As Integer = &H5750
+    Public Const PRODUCT_ID_AP As Integer = &H5751
+    Public Const PRODUCT_ID_GS As Integer = &H5752
+
 
     '*****************************************************************************
     '  Initialise
