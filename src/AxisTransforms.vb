@@ -395,4 +395,23 @@ Public Module AxisTransforms
         OrderRotate(earth.x, earth.y, earth.z, ePitch, eRoll, eHead, "RPY")
     End Sub
 
+    ''' <summary>
+    ''' The designer's name for the view matrix: Matrix3x3 under another name.
+    ''' </summary>
+    Public Class Matrix4x4
+        Inherits Matrix3x3
+    End Class
+
+    ''' <summary>
+    ''' Coordinates with a fourth (w) component.
+    ''' </summary>
+    Public Class Coordinates4Def
+        Inherits AirplaneData.CoordinatesDef
+        Public w As Double
+        Public Sub New(cx As Double, cy As Double, cz As Double, cw As Double)
+            MyBase.New(cx, cy, cz)
+            w = cw
+        End Sub
+    End Class
+
 End Module
