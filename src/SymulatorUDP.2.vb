@@ -504,11 +504,15 @@ Partial Public Class SymulatorUDP
     Public Sub ActivateViewer()
         Dim processes As System.Diagnostics.Process() = System.Diagnostics.Process.GetProcesses()
         For Each p As System.Diagnostics.Process In processes
+            ' A process that ends while the list is read has no name any more: it is skipped.
+            Try
             If p.ProcessName.Contains("FlightSimViewer") And p.MainWindowHandle <> IntPtr.Zero Then
                 ShowWindowAsync(New HandleRef(Nothing, p.MainWindowHandle), 9)
                 SetForegroundWindow(p.MainWindowHandle)
                 Exit Sub
             End If
+            Catch ex As InvalidOperationException
+            End Try
         Next
 
         Dim Path As String = System.IO.Path.GetDirectoryName(Application.ExecutablePath)

@@ -218,8 +218,8 @@ Public Class UDPDataManager
 
     Private Sub InitializeSender()
         Try
-            ' The viewer's address is a setting; its shipped value is this machine.
-            sendingClient = New UdpClient(My.Settings.viewerAddress, outputport)
+            ' Not connected: a connected socket fails its next send once nothing listens there.
+            sendingClient = New UdpClient()
             sendingClient.EnableBroadcast = True
         Catch ex As Exception
             MsgBox(ex.ToString)
@@ -272,7 +272,8 @@ Public Class UDPDataManager
         str = str + UDPField("airspeed", -sim.vehicle.airSpeed.x)
 
         Dim bytessend As Byte() = Encoding.ASCII.GetBytes(str)
-        sendingClient.Send(bytessend, bytessend.Length)
+        ' The viewer's address is a setting; its shipped value is this machine.
+        sendingClient.Send(bytessend, bytessend.Length, My.Settings.viewerAddress, outputport)
 
         If pause Then
             Return

@@ -249,6 +249,7 @@ Public Class SimDevice
     End Sub
 
     Private Function Read(id As UInt32) As Byte()
+        If Name = "AP" And id = UDPDevice.REQUEST.LONGs1 Then Return Autopilot()
         If id >= 6000 And id < 6000 + SETTINGS And Val(System.Text.Encoding.ASCII.GetString(Words(1))) > 2.37 Then
             Dim i As UInt32 = id - 6000UI
             Dim v(REPORT_LEN - 7) As Byte
@@ -293,8 +294,41 @@ Public Class SimDevice
                 End If
             Case Else
                 Words(id) = CType(payload.Clone(), Byte())
+                ' The simulator's flight state (SymulatorUDP.SendToAutopilot): status bit 2 stores
+                ' the base, at the position it carries.
+                If id = UDPDevice.REQUEST.LONGs0 AndAlso (payload(37) And 2) <> 0 Then Base = {BitConverter.ToInt32(payload, 18), BitConverter.ToInt32(payload, 22)}
         End Select
     End Sub
+
+    ''' <summary>The AP's base (longitude, latitude in 1e-7 degrees) once the simulator stored it.</summary>
+    Public Base As Int32()
+
+    ''' <summary>
+    ''' The AP's answer to the simulator (UDPDevice.REQUEST.LONGs1), from the flight state last
+    ''' written (LONGs0): it levels the wings and the nose (mode STAB) or, once a base is stored,
+    ''' banks towards it (mode AUTO, navigation BASE), at half throttle. Words: mode, aileron pair,
+    ''' elevator, rudder, four throttle pairs (us), course difference to the base (degrees).
+    ''' </summary>
+    Private Function Autopilot() As Byte()
+        Dim s As Byte() = Nothing
+        If Not Words.TryGetValue(UDPDevice.REQUEST.LONGs0, s) Then s = New Byte(REPORT_LEN - 7) {}
+        Dim diff As Integer = 0
+        If Base IsNot Nothing Then
+            Dim north As Double = Base(1) - BitConverter.ToInt32(s, 22)
+            Dim east As Double = (Base(0) - BitConverter.ToInt32(s, 18)) * Math.Cos(Base(1) / 10000000.0 * Math.PI / 180)
+            diff = CInt((Math.Atan2(east, north) * 180 / Math.PI - BitConverter.ToUInt16(s, 26) / 100.0 + 540) Mod 360) - 180
+        End If
+        ' 10 us a degree off the target attitude: bank up to 30 degrees towards the base.
+        Dim ail As Integer = CInt(Math.Max(1000, Math.Min(2000, 1500 + 10 * (Math.Max(-30, Math.Min(30, diff)) - BitConverter.ToInt16(s, 14) / 100.0))))
+        Dim elev As Integer = CInt(Math.Max(1000, Math.Min(2000, 1500 - 10 * BitConverter.ToInt16(s, 12) / 100.0)))
+        Dim thr As Integer = 1500 Or (1500 << 16)
+        Dim v(REPORT_LEN - 7) As Byte
+        Dim w As Int32() = {If(Base Is Nothing, 2, 3 Or (5 << 16)), ail Or (ail << 16), elev, 1500, thr, thr, thr, thr, diff And &HFFFF}
+        For i As Integer = 0 To w.Length - 1
+            BitConverter.GetBytes(w(i)).CopyTo(v, i * 4)
+        Next
+        Return v
+    End Function
 
     Public Shared Function SettingName(i As UInt32) As String
         Return "SET" & i.ToString("000")
