@@ -3,7 +3,7 @@ Public Class COMDialog
         Dim ports = IO.Ports.SerialPort.GetPortNames
 
         COMPorts.Items.AddRange(ports)
-        COMPorts.Text = My.Settings.COMPort()
+        COMPorts.Text = "COM" & My.Settings.COMPort()
         ' Always starts at 38400, whatever baud rate was saved before.
         BaudRate.Text = "38400"
     End Sub
@@ -33,7 +33,7 @@ Public Class COMDialog
     Private Sub COMFile_DropDown(sender As Object, e As EventArgs) Handles COMFile.DropDown
         Dim dialog As New SaveFileDialog
 
-        dialog.ShowDialog()
+        If dialog.ShowDialog() = DialogResult.OK Then COMFile.Text = dialog.FileName
         COMFile.DroppedDown = False
     End Sub
 End Class

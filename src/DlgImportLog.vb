@@ -43,10 +43,10 @@ Public Class DlgImportLog
     End Sub
 
     ''' <summary>
-    ''' Holds the state the next click applies. It starts Unchecked, so the first click clears every
-    ''' tick and the next one ticks all.
+    ''' Holds the state the next click applies. It starts Checked, so the first click ticks all and
+    ''' the next one clears every tick.
     ''' </summary>
-    Dim cs As CheckState = CheckState.Unchecked
+    Dim cs As CheckState = CheckState.Checked
     Private Sub BtnSelUnsel_Click(sender As Object, e As EventArgs) Handles BtnSelUnsel.Click
 
         If cs = CheckState.Checked Then

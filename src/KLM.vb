@@ -78,8 +78,11 @@ Module KLM
             End If
         Next
 
-        ' Every value is separated by a comma, both inside a record and between records.
-        coord = Join(logStrings, ",")
+        ' Values of a record are separated by commas, records by white space (one tuple a record).
+        coord = ""
+        For i As Integer = 0 To n - 1 Step 3
+            coord = coord & logStrings(i) & "," & logStrings(i + 1) & "," & logStrings(i + 2) & " "
+        Next
 
         elemnt.AppendChild(doc.CreateTextNode(coord))
 

@@ -53,6 +53,7 @@ Public Class LogViewCtrl
         ' longitude first.
         Dim Lo As Double = ((lon * 10) / 6) / 1000000
         Dim La As Double = ((lat * 10) / 6) / 1000000
+        If Not ready Then Return
         WebBrowser1.Document.InvokeScript("AddBase", New Object() {Lo, La})
         Return
     End Sub
@@ -74,7 +75,7 @@ Public Class LogViewCtrl
 
             Dim Lo As Double = ((log.logs(0).fields(0).value * 10) / 6) / 1000000
             Dim La As Double = ((log.logs(0).fields(1).value * 10) / 6) / 1000000
-            Dim Al As Integer = log.logs(0).fields(5).value
+            Dim Al As Integer = log.logs(0).fields(2).value
             ' SetPlane takes latitude first, unlike AddBase and AddLocation.
             WebBrowser1.Document.InvokeScript("SetPlane", New Object() {La, Lo, Al})
         End If
@@ -89,7 +90,9 @@ Public Class LogViewCtrl
         If Me.InitialZoom = 0 Then Me.InitialZoom = 6
     End Sub
     Public Sub PushPath()
-        ' Clearing comes before the null check, so a missing log still empties the map.
+        ' Clearing comes before the null check, so a missing log still empties the map. Before the
+        ' page is ready there is no map: DocumentCompleted draws the path then.
+        If Not ready Then Return
         WebBrowser1.Document.InvokeScript("Clear")
         If log Is Nothing Then Return
         Dim entry As logInfo
@@ -182,6 +185,8 @@ Public Class LogViewCtrl
             WebBrowser1.ScriptErrorsSuppressed = Not MainForm.Registered
             WebBrowser1.Document.InvokeScript("Initialize", New Object() {InitialZoom, InitialLatitude, InitialLongitude, CInt(InitialMapType)})
             WebBrowser1.Document.InvokeScript("DefinePlane", New Object() {ImageBase64("ic_extra330.png"), 0.7})
+            ready = True
+            PushPath()
         End If
         ready = True
     End Sub
@@ -192,7 +197,7 @@ Public Class LogViewCtrl
     Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
         If log Is Nothing Then Return
         If Not TrackBar1.Value < log.Size Then Return
-        If TrackBar1.Value >= firstLL Then
+        If ready And TrackBar1.Value >= firstLL Then
             WebBrowser1.Document.InvokeScript("MovePlane", New Object() {TrackBar1.Value - firstLL, 0})
         End If
         fillProp(log.logs(TrackBar1.Value))
@@ -213,7 +218,7 @@ Public Class LogViewCtrl
         Else
             If mtr > 9999 Then
                 ' Above 9999 m the value is divided by 1609: 16090 gives "10.0".
-                Return (mtr / 1609).ToString("0.0") + " m"
+                Return (mtr / 1609).ToString("0.0") + " mi"
             Else
                 ' Assigning to Integer rounds: 100 m gives 328 ft.
                 Dim ft As Integer = (mtr * 3.2808399)
@@ -267,7 +272,7 @@ Public Class LogViewCtrl
         metric = CbMetric.Checked
         If log Is Nothing Then Return
         If log.Size Then
-            fillProp(log.logs(TrackBar1.Value))
+            fillProp(log.logs(Math.Min(TrackBar1.Value, log.Size - 1)))
         End If
     End Sub
 
