@@ -101,9 +101,20 @@ Partial Public Class Designer
             selCtrl.BackColor = Color.Transparent
 
         End If
+        m_mouseDrag = False
 
         InvalidateSel()
 
+    End Sub
+
+    Private Sub Designer_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
+        ' Dragging moves the element MouseDown picked as the arrow keys do (inside the screen,
+        ' centring masks kept), keeping the grab point dx, dy under the mouse.
+        If m_mouseDrag And e.Button = Windows.Forms.MouseButtons.Left And Not selCtrl Is Nothing Then
+            Me.Invalidate(New Rectangle(selCtrl.Location, selCtrl.Size))
+            MoveSelObj(e.X - dx - selCtrl.Left, e.Y - dy - selCtrl.Top)
+            InvalidateSel()
+        End If
     End Sub
 
     ''' <summary>
@@ -466,6 +477,9 @@ Partial Public Class Designer
     Private Sub CheckBox3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox3.CheckedChanged
         If Not selCtrl Is Nothing Then
             PropToControl()
+            If selCtrl Is XYMONIT Then
+                UpdateMonBtn()
+            End If
             InvalidateSel()
         End If
     End Sub
@@ -485,6 +499,13 @@ Partial Public Class Designer
     End Sub
 
     Private Sub CheckBox9_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox9.CheckedChanged
+        If Not selCtrl Is Nothing Then
+            PropToControl()
+            InvalidateSel()
+        End If
+    End Sub
+
+    Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged, CheckBox11.CheckedChanged
         If Not selCtrl Is Nothing Then
             PropToControl()
             InvalidateSel()
