@@ -5,6 +5,12 @@
 Public Class Mission
 
     Public items As New List(Of Object)
+    Public osd As HID_connector
+
+    ' The OSD's ten route slots, one API id: slot, part; part 0 the header (vertex count, altitude,
+    ' name), part k the vertices 4k-4 to 4k-1 (longitude, latitude). A header with no vertices
+    ' removes the route in the slot.
+    Public Const ROUTE_API As UInt32 = 80
 
     ' A dialog closed with OK keeps its values, No deletes the item, anything else changes nothing.
     Public Sub Edit(r As MissionRoute)
@@ -141,6 +147,38 @@ Public Class Mission
 
     Private Sub BtDelete_Click(sender As Object, e As EventArgs) Handles BtDelete.Click
         If ListBox1.SelectedItem IsNot Nothing Then Delete(ListBox1.SelectedItem)
+    End Sub
+
+    Private Sub BtOSD_Click(sender As Object, e As EventArgs) Handles BtOSD.Click
+        Dim r As MissionRoute = TryCast(ListBox1.SelectedItem, MissionRoute)
+        If r Is Nothing Then Exit Sub
+        If osd Is Nothing OrElse Not (osd.myDeviceDetected OrElse osd.FindTheHid(0)) Then
+            MsgBox("OSD not connected!")
+            Exit Sub
+        End If
+        Using dlg As New RouteSaveOSD
+            Select Case dlg.ShowDialog(Me)
+                Case DialogResult.OK
+                    WriteRoute(dlg.ListBox1.SelectedIndex, r)
+                Case DialogResult.Abort
+                    WriteRoute(dlg.ListBox1.SelectedIndex, New MissionRoute)
+            End Select
+        End Using
+    End Sub
+
+    Private Sub WriteRoute(slot As Integer, r As MissionRoute)
+        Dim buf As New ReportBuf
+        For Each v As Int32 In {slot, 0, r.points.Count, r.alt}
+            buf.Addlong(v)
+        Next
+        For Each ch As Char In Strings.Left(r.name, 26)
+            buf.AddByte(Asc(ch))
+        Next
+        osd.WriteAPI1_buf(ROUTE_API, buf)
+        For i As Integer = 0 To r.points.Count - 1 Step 4
+            Dim p() As Point = r.points.Skip(i).Concat(New Point(3) {}).ToArray()
+            osd.WriteAPI1_Long10(ROUTE_API, slot, i \ 4 + 1, p(0).X, p(0).Y, p(1).X, p(1).Y, p(2).X, p(2).Y, p(3).X, p(3).Y)
+        Next
     End Sub
 End Class
 

@@ -51,6 +51,8 @@ Public Class SimDevice
     Public ReadOnly SettingUsed(SETTINGS - 1) As Boolean
     ''' <summary>Strings written through API 61, at their offsets: id, length, text.</summary>
     Public ReadOnly StringArea(1023) As Byte
+    ''' <summary>The OSD's ten route slots as Mission writes them (Mission.ROUTE_API); Nothing is empty.</summary>
+    Public ReadOnly Routes(9) As MissionRoute
     Public Programming As Boolean
     Public Restarts As Integer
     Private checksum As ULong
@@ -290,6 +292,15 @@ Public Class SimDevice
                 If w0 = &H5555AAAAUI Then
                     Restarts += 1
                     Programming = False
+                End If
+            Case Mission.ROUTE_API  ' slot w0, part w1: 0 the header (vertex count, altitude, name), else 4 vertices
+                Dim n As Integer = BitConverter.ToInt32(payload, 8)     ' the header's vertex count
+                If w1 = 0 Then
+                    Routes(w0) = If(n = 0, Nothing, New MissionRoute With {.alt = BitConverter.ToInt32(payload, 12), .name = System.Text.Encoding.ASCII.GetString(payload, 16, 27).Split(Chr(0))(0), .points = New List(Of Point)(New Point(n - 1) {})})
+                Else
+                    For k As Integer = 0 To 3
+                        If (w1 - 1) * 4 + k < Routes(w0).points.Count Then Routes(w0).points((w1 - 1) * 4 + k) = New Point(BitConverter.ToInt32(payload, 8 + k * 8), BitConverter.ToInt32(payload, 12 + k * 8))
+                    Next
                 End If
             Case Else
                 Words(id) = CType(payload.Clone(), Byte())

@@ -1,5 +1,6 @@
 ' The Routes tab as MainForm creates it; each dialog is opened by Mission with ShowDialog and
 ' answered here through its own fields and buttons.
+<Collection("Devices")>
 Public Class MissionTests
     Private failure As Exception
 
@@ -197,6 +198,43 @@ Public Class MissionTests
             Check()
             Assert.True(openAfterOK)
             Assert.Equal(DialogResult.Cancel, result)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub RouteIsWrittenToAnOSDSlotAndRemoved()
+        Using host As New Form
+            Dim m = Routes(host)
+            m.osd = DeviceLayerTests.Connect("OSD", HID_connector.PRODUCT_ID_OSD)
+            Dim r As New MissionRoute
+            For i As Integer = 1 To 5
+                r.points.Add(New Point(1000 * i, -2000 * i))
+            Next
+            Answer(Of RouteDlg)(Sub(d)
+                                    d.TxName.Text = "Alpha"
+                                    d.AltNum.Value = 300
+                                    d.OK_Button.PerformClick()
+                                End Sub)
+            m.Edit(r)
+            m.ListBox1.SelectedIndex = 0
+            Answer(Of RouteSaveOSD)(Sub(d)
+                                        d.ListBox1.SelectedIndex = 3
+                                        d.OK_Button.PerformClick()
+                                    End Sub)
+            m.BtOSD.PerformClick()
+            Check()
+            Dim slot As MissionRoute = SimDevice.Device("OSD").Routes(3)
+            Assert.Equal("Alpha", slot.name)
+            Assert.Equal(300, slot.alt)
+            Assert.Equal(r.points, slot.points)
+            Answer(Of RouteSaveOSD)(Sub(d)
+                                        d.ListBox1.SelectedIndex = 3
+                                        d.Remove.PerformClick()
+                                    End Sub)
+            m.BtOSD.PerformClick()
+            Check()
+            Assert.Null(SimDevice.Device("OSD").Routes(3))
+            m.osd.CloseCommunications()
         End Using
     End Sub
 End Class
