@@ -40,8 +40,8 @@ Public Class DedalusSetCtrl
         Dim apm_type As Integer = APM_DELTA
         SetCB(CBRollStab, buf.GetByte(0), 1)
         SetCB(CBPitchStab, buf.GetByte(1), 1)
-        SetCB(CBRollLimit, buf.GetByte(2), 0)
-        SetCB(CBThrottle, buf.GetByte(3), 0)
+        SetCB(CBRollLimit, buf.GetByte(2), 1)
+        SetCB(CBThrottle, buf.GetByte(3), 1)
         SetCB(CBMixSK, buf.GetByte(4), 1)
         f_tmp = buf.GetByte(5)
         If (f_tmp And 1) <> 0 Then CKAileronReverse.Checked = True
@@ -67,7 +67,7 @@ Public Class DedalusSetCtrl
         End If
         If (f_tmp And 4) <> 0 Then RBVTailAlign.Checked = True
         If (f_tmp And 8) <> 0 Then RBVTailOpposite.Checked = True
-        SetCB(CBBackForce, buf.GetByte(7), 0)
+        SetCB(CBBackForce, buf.GetByte(7), 1)
         SetCB(CBSideWind, buf.GetByte(8), 0)
         SetCB(CBSlowDown, buf.GetByte(9), 0)
         ' These are not shown on this page; they are held so that Save can write them back

@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 
 Public Class DeviceRegister
-    Dim con As New OleDbConnection
+    Dim con As OleDbConnection
 
     Public opened As Boolean = False
 
@@ -22,9 +22,9 @@ Public Class DeviceRegister
         Dim provstring As String = "PROVIDER=Microsoft.Jet.OLEDB.4.0;"
         Dim sourcestring As String = "Data Source = " & pathname & ";Extended Properties=Excel 8.0;"
 
-        con.ConnectionString = provstring & sourcestring
-
         Try
+            ' Made here, so a system without the OLE DB provider also ends in the failure return.
+            con = New OleDbConnection(provstring & sourcestring)
             con.Open()
             opened = True
         Catch ex As Exception

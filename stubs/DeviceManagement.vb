@@ -1,7 +1,6 @@
 ' Stand-in for the USB device and its Windows driver: the setupapi / user32 device management
 ' (finding HID device paths by interface GUID, device-change notifications). Here the attached
 ' devices are the simulated ones plugged in (SimDevice.Connected).
-Imports System.Runtime.InteropServices
 
 Public Class DeviceManagement
     Public Const DBT_DEVICEARRIVAL As Int32 = &H8000
@@ -47,8 +46,8 @@ Public Class DeviceManagement
     ''' </summary>
     Public Function DeviceNameMatch(m As Message, mydevicePathName As String) As Boolean
         If m.LParam = IntPtr.Zero OrElse mydevicePathName Is Nothing Then Return False
-        If Marshal.ReadInt32(m.LParam, 4) <> DBT_DEVTYP_DEVICEINTERFACE Then Return False
-        Dim name As String = Marshal.PtrToStringUni(m.LParam + 28)
+        If Runtime.InteropServices.Marshal.ReadInt32(m.LParam, 4) <> DBT_DEVTYP_DEVICEINTERFACE Then Return False
+        Dim name As String = Runtime.InteropServices.Marshal.PtrToStringUni(m.LParam + 28)
         Return String.Compare(name, mydevicePathName, True) = 0
     End Function
 End Class

@@ -1,11 +1,9 @@
 ' Stand-in for the USB device and its Windows driver: the hid.dll calls of the HID host side
 ' (attributes, capabilities, input reports by control transfer). Here they reach the simulated
 ' device behind the handle (SimDevice.vb).
-Imports System.Runtime.InteropServices
-Imports Microsoft.Win32.SafeHandles
 
 Public Class Hid
-    <StructLayout(LayoutKind.Sequential)>
+    <Runtime.InteropServices.StructLayout(Runtime.InteropServices.LayoutKind.Sequential)>
     Public Structure HIDD_ATTRIBUTES
         Public Size As Int32
         Public VendorID As UInt16
@@ -26,7 +24,7 @@ Public Class Hid
         HidGuid = SimDevice.HidGuid
     End Sub
 
-    Public Shared Function HidD_GetAttributes(HidDeviceObject As SafeFileHandle, ByRef Attributes As HIDD_ATTRIBUTES) As Boolean
+    Public Shared Function HidD_GetAttributes(HidDeviceObject As Microsoft.Win32.SafeHandles.SafeFileHandle, ByRef Attributes As HIDD_ATTRIBUTES) As Boolean
         Dim dev As SimDevice = SimDevice.Behind(HidDeviceObject)
         If dev Is Nothing Then Return False
         Attributes.VendorID = CUShort(dev.VendorID)
@@ -35,7 +33,7 @@ Public Class Hid
         Return True
     End Function
 
-    Public Function GetDeviceCapabilities(hidHandle As SafeFileHandle) As HIDP_CAPS
+    Public Function GetDeviceCapabilities(hidHandle As Microsoft.Win32.SafeHandles.SafeFileHandle) As HIDP_CAPS
         Dim caps As New HIDP_CAPS
         If SimDevice.Behind(hidHandle) IsNot Nothing Then
             caps.InputReportByteLength = SimDevice.REPORT_LEN
@@ -48,11 +46,11 @@ Public Class Hid
     ''' Replies come by control transfer, not through an input queue, so there is nothing queued
     ''' to drop.
     ''' </summary>
-    Public Function FlushQueue(hidHandle As SafeFileHandle) As Boolean
+    Public Function FlushQueue(hidHandle As Microsoft.Win32.SafeHandles.SafeFileHandle) As Boolean
         Return SimDevice.Behind(hidHandle) IsNot Nothing
     End Function
 
-    Public Function GetNumberOfInputBuffers(hidDeviceObject As SafeFileHandle, ByRef numberOfInputBuffers As Int32) As Boolean
+    Public Function GetNumberOfInputBuffers(hidDeviceObject As Microsoft.Win32.SafeHandles.SafeFileHandle, ByRef numberOfInputBuffers As Int32) As Boolean
         numberOfInputBuffers = 0
         Return SimDevice.Behind(hidDeviceObject) IsNot Nothing
     End Function
@@ -60,7 +58,7 @@ Public Class Hid
     ''' <summary>
     ''' Asks the device for its input report (its reply to what was last written).
     ''' </summary>
-    Public Function GetInputReportViaControlTransfer(hidHandle As SafeFileHandle, ByRef inputReportBuffer As Byte()) As Boolean
+    Public Function GetInputReportViaControlTransfer(hidHandle As Microsoft.Win32.SafeHandles.SafeFileHandle, ByRef inputReportBuffer As Byte()) As Boolean
         Return SimDevice.GetReply(hidHandle, inputReportBuffer)
     End Function
 

@@ -8,12 +8,9 @@
 ' (little-endian), payload from byte 6, 49 bytes.
 '
 ' The API store (Words) holds for each API id the payload last written to it, by the program
-' (command 77) or by the world around the device (SetWords: sensor readings, radio channels), and
-' an API read (command 9) returns it. A few ids act instead of being stored (Write / Read below);
-' more ids are added there.
-Imports System.IO
-Imports Microsoft.Win32.SafeHandles
-
+' (command 77) or by the world around the device (SetWords / SetBytes: sensor readings, radio
+' channels, graph blocks), and an API read (command 9) returns it. A few ids act instead of being
+' stored (Read / Write below); more ids are added there.
 Public Class SimDevice
     Public Const REPORT_LEN As Integer = 49
     Public Shared ReadOnly HidGuid As New Guid("4d1e55b2-f16f-11cf-88cb-001111000030")
@@ -30,12 +27,13 @@ Public Class SimDevice
     ''' <summary>One open handle: the program's end and the device's reading end of its file.</summary>
     Private Class OpenHandle
         Public dev As SimDevice
-        Public host As FileStream
-        Public reader As FileStream
+        Public host As IO.FileStream
+        Public reader As IO.FileStream
     End Class
 
     Public Const SERIAL_ADDR As UInt32 = &H8007800UI
     Public Const UID_ADDR As UInt32 = &H1FFFF7E8UI
+    Public Const FLASH_START As UInt32 = &H8000000UI
     Public Const FLASH_END As UInt32 = &H8080000UI
     Public Const SETTINGS As Integer = 768
 
@@ -121,39 +119,40 @@ Public Class SimDevice
     ''' Opens the plugged-in device of the path: a handle of a new temporary file, which is unlinked
     ''' at once and stays open at both ends. Any other path gives an invalid handle.
     ''' </summary>
-    Public Shared Function Open(path As String) As SafeFileHandle
+    Public Shared Function Open(path As String) As Microsoft.Win32.SafeHandles.SafeFileHandle
         SyncLock gate
             For Each n As String In Connected
                 If String.Compare(PathOf(n), path, True) = 0 Then
                     Dim tmp As String = IO.Path.GetTempFileName()
                     Dim h As New OpenHandle With {.dev = Device(n)}
-                    h.host = New FileStream(tmp, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
-                    h.reader = New FileStream(tmp, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 8)
-                    File.Delete(tmp)
+                    h.host = New IO.FileStream(tmp, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                    h.reader = New IO.FileStream(tmp, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite, 8)
+                    IO.File.Delete(tmp)
                     Purge()
                     openHandles.Add(h)
                     Return h.host.SafeFileHandle
                 End If
             Next
         End SyncLock
-        Return New SafeFileHandle(New IntPtr(-1), True)
+        Return New Microsoft.Win32.SafeHandles.SafeFileHandle(New IntPtr(-1), True)
     End Function
 
     ''' <summary>The plugged-in device behind an open handle, or Nothing.</summary>
-    Public Shared Function Behind(handle As SafeFileHandle) As SimDevice
+    Public Shared Function Behind(handle As Microsoft.Win32.SafeHandles.SafeFileHandle) As SimDevice
         If handle Is Nothing OrElse handle.IsInvalid OrElse handle.IsClosed Then Return Nothing
         SyncLock gate
             For Each h As OpenHandle In openHandles
                 If h.host.SafeFileHandle Is handle Then
                     If Not Connected.Contains(h.dev.Name) Then Return Nothing
-                    Return Device(h.dev.Name)
+                    Answer(h.dev)
+                    Return h.dev
                 End If
             Next
         End SyncLock
         Return Nothing
     End Function
 
-    Public Shared Function GetReply(handle As SafeFileHandle, ByRef buf As Byte()) As Boolean
+    Public Shared Function GetReply(handle As Microsoft.Win32.SafeHandles.SafeFileHandle, ByRef buf As Byte()) As Boolean
         SyncLock gate
             Dim dev As SimDevice = Behind(handle)
             If dev Is Nothing Then Return False
@@ -226,8 +225,9 @@ Public Class SimDevice
                 Programming = False
             Case 71     ' finish programming: the status report
                 Status()
-            Case 73     ' write flash: address, length, 0, data
+            Case 73     ' write flash: address, length, 0, data; the status sums what was written
                 For i As Integer = 0 To r(6) - 1
+                    If addr + i < FLASH_START Or addr + i >= FLASH_END Then Continue For
                     Memory(addr + CUInt(i)) = r(8 + i)
                     If (i And 1) = 0 Then checksum += r(8 + i) Else checksum += CUInt(r(8 + i)) * 256UI
                 Next
@@ -249,6 +249,7 @@ Public Class SimDevice
     End Sub
 
     Private Function Read(id As UInt32) As Byte()
+        ' Settings by API (6000 probe, 6000+i) come with firmware above 2.37, as BackupSet tells.
         If id >= 6000 And id < 6000 + SETTINGS And Val(System.Text.Encoding.ASCII.GetString(Words(1))) > 2.37 Then
             Dim i As UInt32 = id - 6000UI
             Dim v(REPORT_LEN - 7) As Byte
@@ -325,17 +326,23 @@ Public Class SimDevice
     End Sub
 
     ''' <summary>
-    ''' The world around the device: sets what an API id reads as 32-bit words (sensor readings,
-    ''' radio channels, graph blocks).
+    ''' The world around the device: sets what an API id reads (sensor readings, radio channels,
+    ''' graph blocks), as bytes or as 32-bit words.
     ''' </summary>
-    Public Sub SetWords(id As UInt32, ParamArray w As Int32())
+    Public Sub SetBytes(id As UInt32, ParamArray b As Byte())
         Dim v(REPORT_LEN - 7) As Byte
-        For i As Integer = 0 To w.Length - 1
-            BitConverter.GetBytes(w(i)).CopyTo(v, i * 4)
-        Next
+        b.CopyTo(v, 0)
         SyncLock gate
             Answer(Me)
             Words(id) = v
         End SyncLock
+    End Sub
+
+    Public Sub SetWords(id As UInt32, ParamArray w As Int32())
+        Dim v(w.Length * 4 - 1) As Byte
+        For i As Integer = 0 To w.Length - 1
+            BitConverter.GetBytes(w(i)).CopyTo(v, i * 4)
+        Next
+        SetBytes(id, v)
     End Sub
 End Class
