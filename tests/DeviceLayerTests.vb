@@ -77,10 +77,16 @@ Public Class DeviceLayerTests
         Dim product As Integer = HID_connector.PRODUCT_ID_GS
         If name = "OSD" Then product = HID_connector.PRODUCT_ID_OSD
         If name = "AP" Then product = HID_connector.PRODUCT_ID_AP
+        Dim dev = Connect(name, product)
+        opened.Add(dev)
+        Return dev
+    End Function
+
+    ' Finds a stand-in device as the program does: Initialise with its ids, then FindTheHid.
+    Friend Shared Function Connect(name As String, product As Integer) As HID_connector
         Dim dev As New HID_connector
         dev.Initialise(name, New Form, HID_connector.VENDOR_ID, product)
         Assert.True(dev.FindTheHid(0))
-        opened.Add(dev)
         Return dev
     End Function
 
