@@ -95,6 +95,7 @@ Public Class PartDesigner
             Return
         End If
         currentPart = Part
+        PartView.selectedPart = Part
         PropertyPage.Controls.Clear()
         If Part Is Nothing Then
             Return
@@ -148,14 +149,14 @@ Public Class PartDesigner
     Private Sub ZoomIn_Click(sender As Object, e As EventArgs) Handles ZoomIn.Click
         ' Zoom is kept within 0.1..3. From the default 0.3, the menu steps are ×1.4 (0.42, 0.588,
         ' ...).
-        zoom *= 1.4
-        If zoom > 3 Then zoom = 3
+        PartView.zoom *= 1.4
+        If PartView.zoom > 3 Then PartView.zoom = 3
         PartView.Invalidate()
     End Sub
 
     Private Sub ZoomOut_Click(sender As Object, e As EventArgs) Handles ZoomOut.Click
-        zoom /= 1.4
-        If zoom < 0.1 Then zoom = 0.1
+        PartView.zoom /= 1.4
+        If PartView.zoom < 0.1 Then PartView.zoom = 0.1
         PartView.Invalidate()
     End Sub
 
@@ -276,6 +277,7 @@ Public Class PartDesigner
         PartView.ResetTransform()
         PartsFileName.Text = filename
         PartListBox.Items.Clear()
+        partlist.Clear()
         Dim doc As New XmlDocument()
         Try
             doc.Load(filename)
@@ -309,11 +311,11 @@ Public Class PartDesigner
             Dim doc As New XmlDocument()
             Parts.SavePartsToXML(doc, partlist)
             doc.Save(PartsFileName.Text)
+            changed = False
         Else
             ' ask for filename
             PartsSaveAs_Click(Nothing, Nothing)
         End If
-        changed = False
     End Sub
 
     Private Sub PartsSaveAs_Click(sender As Object, e As EventArgs) Handles PartsSaveAs.Click
@@ -361,6 +363,7 @@ Public Class PartDesigner
         PartsFileName.Text = ""
         massCenter = New AirplaneData.MassPointDef("")
         partlist.Clear()
+        RecalcCG()
         PartListBox.Items.Clear()
         SelectPart(-1)
         PartView.ResetTransform()
@@ -536,32 +539,32 @@ Public Class PartDesigner
     End Sub
 
     Private Sub RollToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles RollToolStripMenuItem.Click
-        matrix.RotateOX(AxisTransforms.Deg2Rad(10))
+        PartView.matrix.RotateOX(AxisTransforms.Deg2Rad(10))
         PartView.Invalidate()
     End Sub
 
     Private Sub RollToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles RollToolStripMenuItem1.Click
-        matrix.RotateOX(AxisTransforms.Deg2Rad(-10))
+        PartView.matrix.RotateOX(AxisTransforms.Deg2Rad(-10))
         PartView.Invalidate()
     End Sub
 
     Private Sub PitchToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PitchToolStripMenuItem.Click
-        matrix.RotateOY(AxisTransforms.Deg2Rad(10))
+        PartView.matrix.RotateOY(AxisTransforms.Deg2Rad(10))
         PartView.Invalidate()
     End Sub
 
     Private Sub PitchToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles PitchToolStripMenuItem1.Click
-        matrix.RotateOY(AxisTransforms.Deg2Rad(-10))
+        PartView.matrix.RotateOY(AxisTransforms.Deg2Rad(-10))
         PartView.Invalidate()
     End Sub
 
     Private Sub YawToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles YawToolStripMenuItem.Click
-        matrix.RotateOZ(AxisTransforms.Deg2Rad(10))
+        PartView.matrix.RotateOZ(AxisTransforms.Deg2Rad(10))
         PartView.Invalidate()
     End Sub
 
     Private Sub YawToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles YawToolStripMenuItem1.Click
-        matrix.RotateOZ(AxisTransforms.Deg2Rad(-10))
+        PartView.matrix.RotateOZ(AxisTransforms.Deg2Rad(-10))
         PartView.Invalidate()
     End Sub
 

@@ -206,9 +206,9 @@ Public Class Part_Wing
                 .length = GetMeters(aileronLen)
                 .chord = (GetMeters(ailChordRoot) + GetMeters(ailChordTip)) / 2
                 .thickness = 0.005
-                .center.x = GetMeters(offsetx) + GetMeters(chordRoot)
+                .center.x = GetMeters(offsetx) - GetMeters(chordRoot)
                 .center.y = GetMeters(span) / 2 - GetMeters(ailOffsetTip) - GetMeters(aileronLen) / 2
-                .center.z = .center.y * Math.Sin(GetRadians(dihedral))
+                .center.z = GetMeters(offsetz) - .center.y * Math.Sin(GetRadians(dihedral))
                 .orientation.pitch = GetRadians(pitch)
                 .orientation.roll = -GetRadians(dihedral)
             End With

@@ -144,7 +144,7 @@ Public Class Part_propulsion : Inherits PartBase
     Function GetPropeller(name As String) As Propeller.PropellerDef
         Select Case name
             Case "APC8x4E"
-                Return New Propeller.APC10x5E("")
+                Return New Propeller.APC8x4E("")
             Case "APC10x5E"
                 Return New Propeller.APC10x5E("")
             Case "APC12x6E"
