@@ -172,6 +172,8 @@ Public Class SymulatorUDPTests
         Using viewer As New UdpClient(New IPEndPoint(IPAddress.Loopback, 6102))
             Try
                 viewer.Client.ReceiveTimeout = 5000
+                ' The shipped value, whatever an earlier run on this machine saved.
+                FPV_manager.My.MySettings.Default.viewerAddress = "127.0.0.1"
                 Start(sim)
                 Pump(0.5)
                 Dim from As New IPEndPoint(IPAddress.Any, 0)
