@@ -1,4 +1,38 @@
 Public Class MainFormTests
+    <Fact>
+    Public Sub MainWindowOpensEveryTabWithItsControlsLaidOut()
+        Using form As MainForm = FPV_manager.My.MyProject.Forms.MainForm
+            form.Show()
+            Assert.Equal("FPV manager", form.Text)
+            For Each page As TabPage In form.TabControlMain.TabPages
+                form.TabControlMain.SelectedTab = page
+                Dim inner As TabControl = page.Controls.OfType(Of TabControl)().FirstOrDefault()
+                For Each shown As TabPage In If(inner Is Nothing, {page}, inner.TabPages.Cast(Of TabPage)().ToArray())
+                    If inner IsNot Nothing Then inner.SelectedTab = shown
+                    Application.DoEvents()
+                    Assert.True(shown.Visible, shown.Name)
+                    Assert.NotEqual("", shown.Text)
+                    CheckLaidOut(shown)
+                Next
+            Next
+        End Using
+    End Sub
+
+    ' Every child has a text where it shows one (a name where it is an input), lies inside its parent and overlaps no sibling.
+    Private Shared Sub CheckLaidOut(parent As Control)
+        Dim kids As Control() = parent.Controls.Cast(Of Control)().Where(Function(c) c.Dock = DockStyle.None).ToArray()
+        For i As Integer = 0 To kids.Length - 1
+            Dim c As Control = kids(i)
+            If TypeOf c Is Label OrElse TypeOf c Is ButtonBase OrElse TypeOf c Is GroupBox Then Assert.True(c.Text <> "", c.Name & " has no text")
+            If TypeOf c Is TextBoxBase OrElse TypeOf c Is UpDownBase OrElse TypeOf c Is ComboBox OrElse TypeOf c Is Level Then Assert.True(c.AccessibleName <> "", c.Name & " has no name")
+            Assert.True(parent.ClientRectangle.Contains(c.Bounds), c.Name & " lies outside " & parent.Name)
+            For j As Integer = i + 1 To kids.Length - 1
+                Assert.False(c.Bounds.IntersectsWith(kids(j).Bounds), c.Name & " overlaps " & kids(j).Name)
+            Next
+            If TypeOf c Is GroupBox OrElse TypeOf c Is Panel Then CheckLaidOut(c)
+        Next
+    End Sub
+
     ' Lets the test paint one tab the way the TabControl asks MyTabControl to.
     Private Class PaintedTabs
         Inherits MyTabControl
