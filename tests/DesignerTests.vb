@@ -280,3 +280,30 @@ Public Class DesignerTests
         Assert.Equal(New Point(128, 90), d.XYCENTER.Location)
     End Sub
 End Class
+
+' Job 7: the layout goes to an OSD slot and comes back from the stand-in OSD.
+<Collection("Devices")>
+Public Class DesignerSlotTests
+    <Fact>
+    Public Sub LayoutWrittenToASlotReadsBack()
+        SimDevice.Reset()
+        Dim osd As HID_connector = DeviceLayerTests.Connect("OSD", HID_connector.PRODUCT_ID_OSD)
+        Using host As New Form With {.ClientSize = New Size(840, 500)}
+            Dim d As New Designer
+            host.Controls.Add(d) : host.Show() : Application.DoEvents()
+            d.XYALT.Left = 300 : d.XYALT.Top = 60 : d.XYALT.Aux1 = 1
+            d.CBTIMER.Checked = False
+            Assert.True(d.WriteSlot(osd, 2))
+            d.XYALT.Left = 10 : d.XYALT.Aux1 = 0
+            d.CBTIMER.Checked = True
+            Assert.True(d.ReadSlot(osd, 3))                  ' an empty slot changes nothing
+            Assert.Equal(10, d.XYALT.Left)
+            Assert.True(d.ReadSlot(osd, 2))
+            Assert.Equal(New Point(300, 60), d.XYALT.Location)
+            Assert.Equal(1, d.XYALT.Aux1)
+            Assert.False(d.XYTIMER.Visible)
+            Assert.False(d.CBTIMER.Checked)
+        End Using
+        osd.CloseCommunications()
+    End Sub
+End Class
