@@ -8,12 +8,9 @@
 ' (little-endian), payload from byte 6, 49 bytes.
 '
 ' The API store (Words) holds for each API id the payload last written to it, by the program
-' (command 77) or by the world around the device (SetWords: sensor readings, radio channels), and
-' an API read (command 9) returns it. A few ids act instead of being stored (Write / Read below);
-' more ids are added there.
-Imports System.IO
-Imports Microsoft.Win32.SafeHandles
-
+' (command 77) or by the world around the device (SetWords / SetBytes: sensor readings, radio
+' channels, graph blocks), and an API read (command 9) returns it. A few ids act instead of being
+' stored (Read / Write below); more ids are added there.
 Public Class SimDevice
     Public Const REPORT_LEN As Integer = 49
     Public Shared ReadOnly HidGuid As New Guid("4d1e55b2-f16f-11cf-88cb-001111000030")
@@ -30,12 +27,13 @@ Public Class SimDevice
     ''' <summary>One open handle: the program's end and the device's reading end of its file.</summary>
     Private Class OpenHandle
         Public dev As SimDevice
-        Public host As FileStream
-        Public reader As FileStream
+        Public host As IO.FileStream
+        Public reader As IO.FileStream
     End Class
 
     Public Const SERIAL_ADDR As UInt32 = &H8007800UI
     Public Const UID_ADDR As UInt32 = &H1FFFF7E8UI
+    Public Const FLASH_START As UInt32 = &H8000000UI
     Public Const FLASH_END As UInt32 = &H8080000UI
     Public Const SETTINGS As Integer = 768
 
@@ -51,6 +49,8 @@ Public Class SimDevice
     Public ReadOnly SettingUsed(SETTINGS - 1) As Boolean
     ''' <summary>Strings written through API 61, at their offsets: id, length, text.</summary>
     Public ReadOnly StringArea(1023) As Byte
+    ''' <summary>The OSD's ten route slots as Mission writes them (Mission.ROUTE_API); Nothing is empty.</summary>
+    Public ReadOnly Routes(9) As MissionRoute
     Public Programming As Boolean
     Public Restarts As Integer
     Private checksum As ULong
@@ -121,39 +121,40 @@ Public Class SimDevice
     ''' Opens the plugged-in device of the path: a handle of a new temporary file, which is unlinked
     ''' at once and stays open at both ends. Any other path gives an invalid handle.
     ''' </summary>
-    Public Shared Function Open(path As String) As SafeFileHandle
+    Public Shared Function Open(path As String) As Microsoft.Win32.SafeHandles.SafeFileHandle
         SyncLock gate
             For Each n As String In Connected
                 If String.Compare(PathOf(n), path, True) = 0 Then
                     Dim tmp As String = IO.Path.GetTempFileName()
                     Dim h As New OpenHandle With {.dev = Device(n)}
-                    h.host = New FileStream(tmp, FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite)
-                    h.reader = New FileStream(tmp, FileMode.Open, FileAccess.Read, FileShare.ReadWrite, 8)
-                    File.Delete(tmp)
+                    h.host = New IO.FileStream(tmp, IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                    h.reader = New IO.FileStream(tmp, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite, 8)
+                    IO.File.Delete(tmp)
                     Purge()
                     openHandles.Add(h)
                     Return h.host.SafeFileHandle
                 End If
             Next
         End SyncLock
-        Return New SafeFileHandle(New IntPtr(-1), True)
+        Return New Microsoft.Win32.SafeHandles.SafeFileHandle(New IntPtr(-1), True)
     End Function
 
     ''' <summary>The plugged-in device behind an open handle, or Nothing.</summary>
-    Public Shared Function Behind(handle As SafeFileHandle) As SimDevice
+    Public Shared Function Behind(handle As Microsoft.Win32.SafeHandles.SafeFileHandle) As SimDevice
         If handle Is Nothing OrElse handle.IsInvalid OrElse handle.IsClosed Then Return Nothing
         SyncLock gate
             For Each h As OpenHandle In openHandles
                 If h.host.SafeFileHandle Is handle Then
                     If Not Connected.Contains(h.dev.Name) Then Return Nothing
-                    Return Device(h.dev.Name)
+                    Answer(h.dev)
+                    Return h.dev
                 End If
             Next
         End SyncLock
         Return Nothing
     End Function
 
-    Public Shared Function GetReply(handle As SafeFileHandle, ByRef buf As Byte()) As Boolean
+    Public Shared Function GetReply(handle As Microsoft.Win32.SafeHandles.SafeFileHandle, ByRef buf As Byte()) As Boolean
         SyncLock gate
             Dim dev As SimDevice = Behind(handle)
             If dev Is Nothing Then Return False
@@ -226,8 +227,9 @@ Public Class SimDevice
                 Programming = False
             Case 71     ' finish programming: the status report
                 Status()
-            Case 73     ' write flash: address, length, 0, data
+            Case 73     ' write flash: address, length, 0, data; the status sums what was written
                 For i As Integer = 0 To r(6) - 1
+                    If addr + i < FLASH_START Or addr + i >= FLASH_END Then Continue For
                     Memory(addr + CUInt(i)) = r(8 + i)
                     If (i And 1) = 0 Then checksum += r(8 + i) Else checksum += CUInt(r(8 + i)) * 256UI
                 Next
@@ -249,6 +251,8 @@ Public Class SimDevice
     End Sub
 
     Private Function Read(id As UInt32) As Byte()
+        If Name = "AP" And id = UDPDevice.REQUEST.LONGs1 Then Return Autopilot()
+        ' Settings by API (6000 probe, 6000+i) come with firmware above 2.37, as BackupSet tells.
         If id >= 6000 And id < 6000 + SETTINGS And Val(System.Text.Encoding.ASCII.GetString(Words(1))) > 2.37 Then
             Dim i As UInt32 = id - 6000UI
             Dim v(REPORT_LEN - 7) As Byte
@@ -291,10 +295,52 @@ Public Class SimDevice
                     Restarts += 1
                     Programming = False
                 End If
+            Case Mission.ROUTE_API  ' slot w0, part w1: 0 the header (vertex count, altitude, name), else 4 vertices
+                Dim n As Integer = BitConverter.ToInt32(payload, 8)     ' the header's vertex count
+                If w1 = 0 Then
+                    Routes(w0) = If(n = 0, Nothing, New MissionRoute With {.alt = BitConverter.ToInt32(payload, 12), .name = System.Text.Encoding.ASCII.GetString(payload, 16, 27).Split(Chr(0))(0), .points = New List(Of Point)(New Point(n - 1) {})})
+                Else
+                    For k As Integer = 0 To 3
+                        If (w1 - 1) * 4 + k < Routes(w0).points.Count Then Routes(w0).points((w1 - 1) * 4 + k) = New Point(BitConverter.ToInt32(payload, 8 + k * 8), BitConverter.ToInt32(payload, 12 + k * 8))
+                    Next
+                End If
             Case Else
                 Words(id) = CType(payload.Clone(), Byte())
+                ' The simulator's flight state (SymulatorUDP.SendToAutopilot): status bit 2 stores
+                ' the base, at the position it carries.
+                If id = UDPDevice.REQUEST.LONGs0 AndAlso (payload(37) And 2) <> 0 Then Base = {BitConverter.ToInt32(payload, 18), BitConverter.ToInt32(payload, 22)}
         End Select
     End Sub
+
+    ''' <summary>The AP's base (longitude, latitude in 1e-7 degrees) once the simulator stored it.</summary>
+    Public Base As Int32()
+
+    ''' <summary>
+    ''' The AP's answer to the simulator (UDPDevice.REQUEST.LONGs1), from the flight state last
+    ''' written (LONGs0): it levels the wings and the nose (mode STAB) or, once a base is stored,
+    ''' banks towards it (mode AUTO, navigation BASE), at half throttle. Words: mode, aileron pair,
+    ''' elevator, rudder, four throttle pairs (us), course difference to the base (degrees).
+    ''' </summary>
+    Private Function Autopilot() As Byte()
+        Dim s As Byte() = Nothing
+        If Not Words.TryGetValue(UDPDevice.REQUEST.LONGs0, s) Then s = New Byte(REPORT_LEN - 7) {}
+        Dim diff As Integer = 0
+        If Base IsNot Nothing Then
+            Dim north As Double = Base(1) - BitConverter.ToInt32(s, 22)
+            Dim east As Double = (Base(0) - BitConverter.ToInt32(s, 18)) * Math.Cos(Base(1) / 10000000.0 * Math.PI / 180)
+            diff = CInt((Math.Atan2(east, north) * 180 / Math.PI - BitConverter.ToUInt16(s, 26) / 100.0 + 540) Mod 360) - 180
+        End If
+        ' 10 us a degree off the target attitude: bank up to 30 degrees towards the base.
+        Dim ail As Integer = CInt(Math.Max(1000, Math.Min(2000, 1500 + 10 * (Math.Max(-30, Math.Min(30, diff)) - BitConverter.ToInt16(s, 14) / 100.0))))
+        Dim elev As Integer = CInt(Math.Max(1000, Math.Min(2000, 1500 - 10 * BitConverter.ToInt16(s, 12) / 100.0)))
+        Dim thr As Integer = 1500 Or (1500 << 16)
+        Dim v(REPORT_LEN - 7) As Byte
+        Dim w As Int32() = {If(Base Is Nothing, 2, 3 Or (5 << 16)), ail Or (ail << 16), elev, 1500, thr, thr, thr, thr, diff And &HFFFF}
+        For i As Integer = 0 To w.Length - 1
+            BitConverter.GetBytes(w(i)).CopyTo(v, i * 4)
+        Next
+        Return v
+    End Function
 
     Public Shared Function SettingName(i As UInt32) As String
         Return "SET" & i.ToString("000")
@@ -325,17 +371,23 @@ Public Class SimDevice
     End Sub
 
     ''' <summary>
-    ''' The world around the device: sets what an API id reads as 32-bit words (sensor readings,
-    ''' radio channels, graph blocks).
+    ''' The world around the device: sets what an API id reads (sensor readings, radio channels,
+    ''' graph blocks), as bytes or as 32-bit words.
     ''' </summary>
-    Public Sub SetWords(id As UInt32, ParamArray w As Int32())
+    Public Sub SetBytes(id As UInt32, ParamArray b As Byte())
         Dim v(REPORT_LEN - 7) As Byte
-        For i As Integer = 0 To w.Length - 1
-            BitConverter.GetBytes(w(i)).CopyTo(v, i * 4)
-        Next
+        b.CopyTo(v, 0)
         SyncLock gate
             Answer(Me)
             Words(id) = v
         End SyncLock
+    End Sub
+
+    Public Sub SetWords(id As UInt32, ParamArray w As Int32())
+        Dim v(w.Length * 4 - 1) As Byte
+        For i As Integer = 0 To w.Length - 1
+            BitConverter.GetBytes(w(i)).CopyTo(v, i * 4)
+        Next
+        SetBytes(id, v)
     End Sub
 End Class
