@@ -1,10 +1,5 @@
 Imports System.Reflection
 
-' Windows Forms under Mono (and libgdiplus below it) is not safe for forms on several threads at
-' once: test classes that show forms in parallel crash or hang the test host. The tests run one
-' class at a time.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ' The OSD layout designer as MainForm puts it on its OSD Layout tab: New Designer on a shown form.
 Public Class DesignerTests
     Implements IDisposable
