@@ -17,6 +17,8 @@ Friend Class DialogAnswers
     End Sub
 
     Private Sub Answer(sender As Object, e As EventArgs)
+        ' A file dialog shown again (the same component) brings back its hidden form.
+        done.RemoveWhere(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
             If Not f.Modal OrElse done.Contains(f) Then Continue For
             If OnForm IsNot Nothing AndAlso OnForm(f) Then Continue For
@@ -221,7 +223,7 @@ Public Class DeviceLayerTests
     ' Firmware and language files
     '--------------------------------------------------------------------------------------------
 
-    Private Shared Function HexRecord(type As Integer, addr As Integer, ParamArray data As Byte()) As String
+    Friend Shared Function HexRecord(type As Integer, addr As Integer, ParamArray data As Byte()) As String
         Dim bytes As New List(Of Byte) From {CByte(data.Length), CByte(addr >> 8), CByte(addr And 255), CByte(type)}
         bytes.AddRange(data)
         bytes.Add(CByte((256 - bytes.Sum(Function(b) CInt(b)) Mod 256) Mod 256))
@@ -233,7 +235,7 @@ Public Class DeviceLayerTests
     ''' second one "A"), then per record ":", a mix character and each hex digit shifted by the mix
     ''' and the mixer entry from index 2 on.
     ''' </summary>
-    Private Shared Sub WriteFirmware(fname As String, records As String())
+    Friend Shared Sub WriteFirmware(fname As String, records As String())
         Dim header As String = "0A" & "314159265358979323846264338327950288419716939"
         Dim mix As Byte = 35
         Dim f As New List(Of Byte)(System.Text.Encoding.ASCII.GetBytes(header & vbCrLf))
@@ -248,7 +250,7 @@ Public Class DeviceLayerTests
         File.WriteAllBytes(fname, f.ToArray())
     End Sub
 
-    Private Shared ReadOnly Block As Byte() = Enumerable.Range(1, 16).Select(Function(i) CByte(i * 15)).ToArray()
+    Friend Shared ReadOnly Block As Byte() = Enumerable.Range(1, 16).Select(Function(i) CByte(i * 15)).ToArray()
 
     <Fact>
     Public Sub FirmwareUpdateWritesTheFileAndEndsWithAMatchingChecksum()
