@@ -8,10 +8,6 @@ Partial Public Class Designer
 
     'layout variables
 
-    ''' <summary>
-    ''' 576 by 500 is the design area; centered positions use half of each, 288 and 250.
-    ''' </summary>
-
     Public Sub SelectControl(ByVal sel As Control)
         Dim ctl As Control
         Dim ctn As String

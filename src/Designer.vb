@@ -106,6 +106,9 @@ Partial Public Class Designer
     Private Const Osd_dy As Integer = 250
 
     ' Maximum number of characters on the X coordinate. This value is used to send data to the telemetry Port
+    ''' <summary>
+    ''' 576 by 500 is the design area; centered positions use half of each, 288 and 250.
+    ''' </summary>
     Private Const MaxX As Integer = 576
     Private Const MaxY As Integer = 500
 
