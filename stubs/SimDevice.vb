@@ -52,6 +52,9 @@ Public Class SimDevice
     ''' <summary>Strings written through API 61, at their offsets: id, length, text.</summary>
     Public ReadOnly StringArea(1023) As Byte
     Public Programming As Boolean
+    ''' <summary>The GS's logs, name and bytes (.gsl layout), reached through GsLogImport's API ids.</summary>
+    Public ReadOnly Logs As New List(Of KeyValuePair(Of String, Byte()))
+    Private logSel, logPos As Integer
     Public Restarts As Integer
     Private checksum As ULong
     Private ReadOnly reply(REPORT_LEN - 1) As Byte
@@ -74,7 +77,12 @@ Public Class SimDevice
                 Dim ap As New SimDevice(name, HID_connector.PRODUCT_ID_AP, "2.40", 4, 10022)
                 ap.SetWords(2, 2)           ' model A
                 Return ap
-            Case "GS" : Return New SimDevice(name, HID_connector.PRODUCT_ID_GS, "2.40", 2, 10023)
+            Case "GS"
+                Dim gs As New SimDevice(name, HID_connector.PRODUCT_ID_GS, "2.40", 2, 10023)
+                For n As Integer = 1 To 3       ' a few logs: n * 20 s flown east from 52.2N 21E
+                    gs.Logs.Add(New KeyValuePair(Of String, Byte())("LOG0" & n, Enumerable.Range(0, n * 20).SelectMany(Function(t) GslPacket(t, 12600000 + t * 100, 31320000, 100 + t)).ToArray()))
+                Next
+                Return gs
         End Select
         Return Nothing
     End Function
@@ -263,6 +271,12 @@ Public Class SimDevice
             End If
             Return v
         End If
+        If id = API_LOG_INFO Then Return BitConverter.GetBytes(Logs.Count).Concat(BitConverter.GetBytes(If(logSel < Logs.Count, Logs(logSel).Value.Length, 0))).ToArray()
+        If id = API_LOG_NAME Then Return System.Text.Encoding.ASCII.GetBytes(Logs(logSel).Key & Chr(0))
+        If id = API_LOG_DATA Then
+            logPos += 40
+            Return Logs(logSel).Value.Skip(logPos - 40).Take(40).ToArray()
+        End If
         Dim w As Byte() = Nothing
         If Words.TryGetValue(id, w) Then Return w
         Return New Byte() {}
@@ -286,6 +300,11 @@ Public Class SimDevice
                     Array.Clear(SettingValue, 0, SETTINGS)
                     Array.Clear(SettingUsed, 0, SETTINGS)
                 End If
+            Case API_LOG_SELECT
+                logSel = CInt(w0)
+                logPos = CInt(w1)
+            Case API_LOG_DELETE
+                Logs.RemoveAt(CInt(w0))
             Case 999    ' restart
                 If w0 = &H5555AAAAUI Then
                     Restarts += 1
@@ -295,6 +314,11 @@ Public Class SimDevice
                 Words(id) = CType(payload.Clone(), Byte())
         End Select
     End Sub
+
+    ''' <summary>One .gsl packet (type 1) with position and altitude.</summary>
+    Private Shared Function GslPacket(sec As Integer, lon As Integer, lat As Integer, alt As Integer) As Byte()
+        Return {CByte(&H24), CByte(1)}.Concat(BitConverter.GetBytes(CUShort(sec))).Concat({CByte(3), CByte(0)}).Concat(BitConverter.GetBytes(lon)).Concat({CByte(1)}).Concat(BitConverter.GetBytes(lat)).Concat({CByte(2)}).Concat(BitConverter.GetBytes(alt)).ToArray()
+    End Function
 
     Public Shared Function SettingName(i As UInt32) As String
         Return "SET" & i.ToString("000")
