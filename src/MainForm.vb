@@ -58,7 +58,13 @@ Partial Public Class MainForm
         End Using
     End Sub
 
-    ' The port and rate go through the settings COMDialog saves; its File box is MnuLogName.
+    Private Sub ImportGSlog_Click(sender As Object, e As EventArgs) Handles ImportGSlog.Click
+        If BackupSet.DetectDevice(gs) = 0 Then Exit Sub
+        ImportGSLogs(gs)
+    End Sub
+
+    ' The port and rate are the settings COMDialog saves; its File box edits MnuLogName, the file
+    ' the recording goes to.
     Private Sub SerialRecord_Click(sender As Object, e As EventArgs) Handles SerialRecord.Click
         If recorder.Recording Then
             recorder.Stop()

@@ -66,6 +66,25 @@ Public Class MainWindowMenuTests
         Assert.Equal({"No log loaded", "No log loaded"}, answers.Seen)
     End Sub
 
+    <Fact>
+    Public Sub LogsImportFromTheGroundStation()
+        Dim dir = Path.Combine(Path.GetTempPath(), "i11_" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        answers.OnForm = Function(f)
+                             Dim dlg = TryCast(f, DlgImportLog)
+                             If dlg Is Nothing Then Return False
+                             dlg.LogList.SetItemChecked(1, True)
+                             dlg.LogPathTx.Text = dir
+                             dlg.BtnImport.PerformClick()
+                             Return True
+                         End Function
+        form.ImportGSlog.PerformClick()
+        Dim log As New loglist
+        log.LoadFile(Directory.GetFiles(dir).Single())     ' LOG02, dated
+        Directory.Delete(dir, True)
+        Assert.Equal(40, log.Size)
+    End Sub
+
     ' The port can't open here: the start reports it and records nothing; a recording stops.
     <Fact>
     Public Sub SerialRecordingStartsFromThePortDialogAndStops()
