@@ -86,17 +86,23 @@ Partial Public Class MainForm
 
     ' OSD layout
 
-    ' Each template is the embedded file its item names: F16Template loads "F16.xml".
+    ' Each template is the embedded file its item names: F16Template loads "F16.xml". The layout's
+    ' name (in the file) shows in TxLayoutName.
     Private Sub Template_Click(sender As Object, e As EventArgs) Handles F16Template.Click, F16SmallTemplate.Click, M644Template.Click, InvertTemplate.Click, CompassTemplate.Click, ILSTemplate.Click, EmptyTemplate.Click
         LayoutDesigner.FromAssembly(Replace(sender.Name, "Template", ".xml"))
+        TxLayoutName.Text = LayoutDesigner.layoutName
     End Sub
 
     Private Sub LayOpenFromFile_Click(sender As Object, e As EventArgs) Handles LayOpenFromFile.Click
-        If OpenFileLayout.ShowDialog() = DialogResult.OK Then LayoutDesigner.OpenFile(OpenFileLayout.FileName)
+        If OpenFileLayout.ShowDialog() <> DialogResult.OK Then Return
+        LayoutDesigner.OpenFile(OpenFileLayout.FileName)
+        TxLayoutName.Text = LayoutDesigner.layoutName
     End Sub
 
     Private Sub LaySaveToFile_Click(sender As Object, e As EventArgs) Handles LaySaveToFile.Click
-        If SaveFileLayout.ShowDialog() = DialogResult.OK Then LayoutDesigner.SaveFile(SaveFileLayout.FileName)
+        If SaveFileLayout.ShowDialog() <> DialogResult.OK Then Return
+        LayoutDesigner.layoutName = TxLayoutName.Text
+        LayoutDesigner.SaveFile(SaveFileLayout.FileName)
     End Sub
 
     ' The slot is the item's place in its menu: Current layout 0, User 1 to 4.

@@ -88,20 +88,22 @@ Public Class MainWindowMenuTests
     ' The port can't open here: the start reports it and records nothing; a recording stops.
     <Fact>
     Public Sub SerialRecordingStartsFromThePortDialogAndStops()
-        Dim gsl = TempFile(".gsl")
+        Dim gsl = TempFile(".gsl"), shown As String = Nothing
+        form.MnuLogName.Text = "before.gsl"
         CancelNext()
         form.SerialRecord.PerformClick()
         Assert.Empty(answers.Seen)
         answers.OnForm = Function(f)
                              Dim dlg = TryCast(f, COMDialog)
                              If dlg Is Nothing Then Return False
-                             Assert.Equal("", dlg.COMFile.Text)
+                             shown = dlg.COMFile.Text
                              dlg.COMPorts.Items.Add("COM250")
                              dlg.COMPorts.Text = "COM250" : dlg.COMFile.Text = gsl
                              dlg.BtnOK.PerformClick()
                              Return True
                          End Function
         form.SerialRecord.PerformClick()
+        Assert.Equal("before.gsl", shown)
         Assert.Equal(gsl, form.MnuLogName.Text)
         Assert.Equal(250, FPV_manager.My.MySettings.Default.COMPort)
         Assert.Single(answers.Seen)
@@ -118,11 +120,13 @@ Public Class MainWindowMenuTests
         Dim lay = TempFile(".lay")
         Dim alt As OSDControl = form.LayoutDesigner.XYALT
         alt.Location = New Point(300, 60)
+        form.TxLayoutName.Text = "mine"
         answers.FileName = lay
         form.LaySaveToFile.PerformClick()
-        alt.Left = 10
+        alt.Left = 10 : form.TxLayoutName.Text = ""
         form.LayOpenFromFile.PerformClick()
         Assert.Equal(New Point(300, 60), alt.Location)
+        Assert.Equal("mine", form.TxLayoutName.Text)
         form.LayWriteUser3.PerformClick()
         alt.Left = 10
         form.LayReadUser2.PerformClick()              ' an empty slot changes nothing
@@ -175,7 +179,7 @@ Public Class MainWindowMenuTests
                                Try
                                    For Each item As ToolStripItem In main.LayTemplate.DropDownItems
                                        item.PerformClick()
-                                       loaded.Add(main.LayoutDesigner.layoutName)
+                                       loaded.Add(main.TxLayoutName.Text)
                                    Next
                                Finally
                                    AppDomain.CurrentDomain.SetData("loaded", String.Join(",", loaded))
