@@ -39,6 +39,7 @@ Partial Public Class MainForm
         DedalusSet.Init(ap)
         RTGraph.device = ap
         SimUDP.SetDevice(ap)
+        SimUDP.Register(Registered())
     End Sub
 
     ' Arrivals and removals of devices (WM_DEVICECHANGE, registered for by FindTheHid) reach each
