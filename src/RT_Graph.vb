@@ -54,7 +54,7 @@ Public Class RT_Graph
         Dim w As Integer = bmp.Width
         ' Reading from px pixels in moves every row left by px; the first pixels of each row spill
         ' into the end of the row above and are painted over below.
-        Marshal.Copy(ptr + px * 4, rgbValues, 0, pixels - px * 4)
+        Marshal.Copy(ptr + px * 4, rgbValues, 0, pixels - px)
 
         Dim h0 As Integer = GetH(0)
         Dim x As Integer
