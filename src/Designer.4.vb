@@ -47,6 +47,8 @@ Partial Public Class Designer
     Private Sub Designer_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDown
         Dim ctl As Control
         Dim c2 As OSDControl
+        ' Mono hands a click on a disabled element the position inside it: the designer's own is read.
+        e = InDesigner(e)
 
         ' Any click first clears the selection, so a click on empty space leaves nothing selected.
         unselect()
@@ -103,9 +105,15 @@ Partial Public Class Designer
 
     End Sub
 
+    Private Function InDesigner(e As MouseEventArgs) As MouseEventArgs
+        Dim p As Point = PointToClient(MousePosition)
+        Return New MouseEventArgs(e.Button, e.Clicks, p.X, p.Y, e.Delta)
+    End Function
+
     Private Sub Designer_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
         ' Dragging moves the element MouseDown picked as the arrow keys do (inside the screen,
         ' centring masks kept), keeping the grab point dx, dy under the mouse.
+        e = InDesigner(e)
         If m_mouseDrag And e.Button = Windows.Forms.MouseButtons.Left And Not selCtrl Is Nothing Then
             Me.Invalidate(New Rectangle(selCtrl.Location, selCtrl.Size))
             MoveSelObj(e.X - dx - selCtrl.Left, e.Y - dy - selCtrl.Top)

@@ -116,6 +116,9 @@ Public Class LogViewCtrl
             End Try
         Next
         WebBrowser1.Document.InvokeScript("DrawPath")
+        ' The log's base: the last record that holds one.
+        Dim withBase As logInfo = log.logs.LastOrDefault(Function(r) r IsNot Nothing AndAlso r.fields(FIELD_IDX.base_lon).value <> 0 And r.fields(FIELD_IDX.base_lat).value <> 0)
+        If withBase IsNot Nothing Then Base(withBase.fields(FIELD_IDX.base_lon).value, withBase.fields(FIELD_IDX.base_lat).value)
     End Sub
 
     Public Function TxVideo(v As Integer, m As Integer) As String

@@ -128,7 +128,7 @@ Partial Class MainForm
         Me.OSDCalTempSave = New System.Windows.Forms.Button()
         Me.Label93 = New System.Windows.Forms.Label()
         Me.TabOSDSymulator = New System.Windows.Forms.TabPage()
-        Me.Symulator = New FPV_manager.SymulatorCtrl()
+        Me.Symulator = New FPV_manager.SymulatorUDP()
         Me.Icons = New System.Windows.Forms.ImageList(Me.components)
         Me.TabAutopilot = New System.Windows.Forms.TabPage()
         Me.TabControlAp = New FPV_manager.MyTabControl()
@@ -3757,7 +3757,7 @@ Partial Class MainForm
     Friend WithEvents OSDCalTempSave As System.Windows.Forms.Button
     Friend WithEvents Label93 As System.Windows.Forms.Label
     Friend WithEvents TabOSDSymulator As System.Windows.Forms.TabPage
-    Friend WithEvents Symulator As FPV_manager.SymulatorCtrl
+    Friend WithEvents Symulator As FPV_manager.SymulatorUDP
     Friend WithEvents Icons As System.Windows.Forms.ImageList
     Friend WithEvents TabAutopilot As System.Windows.Forms.TabPage
     Friend WithEvents TabControlAp As FPV_manager.MyTabControl

@@ -40,6 +40,8 @@ Partial Public Class MainForm
         RTGraph.device = ap
         SimUDP.SetDevice(ap)
         SimUDP.Register(Registered())
+        Symulator.SetDevice(ap)
+        Symulator.Register(Registered())
     End Sub
 
     ' Arrivals and removals of devices (WM_DEVICECHANGE, registered for by FindTheHid) reach each
@@ -55,6 +57,7 @@ Partial Public Class MainForm
 
     Private Sub MainForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         SimUDP.Terminate()
+        Symulator.Terminate()
         osd.CloseCommunications()
         ap.CloseCommunications()
         gs.CloseCommunications()

@@ -60,6 +60,8 @@ Public Class Mission
                     SetRunway(r.nr, old)
             End Select
         End Using
+        ' The preview ends with the dialog: the map shows the routes again.
+        Map.SetRunway(0)
     End Sub
 
     Public Sub Edit(o As MissionObstacle)
@@ -117,6 +119,23 @@ Public Class Mission
     Private Sub ShowList()
         ListBox1.Items.Clear()
         ListBox1.Items.AddRange(items.ToArray())
+        Map.routes = items.OfType(Of MissionRoute).ToList()
+        Map.Invalidate()
+    End Sub
+
+    Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
+        Map.selected = TryCast(ListBox1.SelectedItem, MissionRoute)
+        Map.Invalidate()
+    End Sub
+
+    ' A left click on the map gives the route selected in the list a vertex there, up to RouteDlg's
+    ' limit of 127.
+    Private Sub Map_MouseClick(sender As Object, e As MouseEventArgs) Handles Map.MouseClick
+        Dim r As MissionRoute = TryCast(ListBox1.SelectedItem, MissionRoute)
+        If e.Button <> MouseButtons.Left OrElse r Is Nothing OrElse r.points.Count >= 127 Then Exit Sub
+        r.points.Add(Map.ToPoint(e.X, e.Y))
+        ShowList()
+        ListBox1.SelectedItem = r
     End Sub
 
     Private Sub BtRoute_Click(sender As Object, e As EventArgs) Handles BtRoute.Click

@@ -30,10 +30,3 @@ Public Class SimulatorHITL
     End Sub
 
 End Class
-
-''' <summary>
-''' The simulator on the main window's OSD tab (MainForm creates it under this name).
-''' </summary>
-Public Class SymulatorCtrl
-    Inherits SimulatorHITL
-End Class

@@ -22,8 +22,12 @@ Public Class DesignerTests
         hosts.ForEach(Sub(h) h.Dispose())
     End Sub
 
+    ' The mouse stands at the designer's point x, y; the event carries it as Mono delivers a click on
+    ' a disabled element: inside the element (Altitude, the one the test clicks).
     Private Sub Mouse(what As String, b As MouseButtons, x As Integer, y As Integer)
-        GetType(Control).GetMethod("On" & what, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, New Object() {New MouseEventArgs(b, 1, x, y, 0)})
+        Cursor.Position = d.PointToScreen(New Point(x, y))
+        Dim inside As New MouseEventArgs(b, 1, x - d.XYALT.Left, y - d.XYALT.Top, 0)
+        GetType(Control).GetMethod("On" & what, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(d, New Object() {inside})
     End Sub
 
     Private Sub Key(k As Keys)

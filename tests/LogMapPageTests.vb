@@ -29,6 +29,10 @@ document.getElementById('map').dispatchEvent(new MouseEvent('mousemove', { clien
 out.push(got);
 Clear();
 out.push(a('path', 'points') + '|' + document.getElementById('bases').childNodes.length + '|' + a('plane', 'visibility'));
+AddLocation(-43.2, -22.9); AddLocation(-43.1, -22.95); AddLocation(-43.15, -23.0);
+DrawPath();
+AddBase(-43.19, -22.91);
+c = document.getElementById('bases').firstChild; out.push(a('path', 'points') + ' ' + c.getAttribute('cx') + ',' + c.getAttribute('cy'));
 var pre = document.createElement('pre'); pre.id = 'out'; pre.textContent = out.join('\n'); document.body.appendChild(pre);
 </script>"
 
@@ -65,10 +69,11 @@ var pre = document.createElement('pre'); pre.id = 'out'; pre.textContent = out.j
         Dim centre = Pt(o(0))
         Dim path = o(1).Split(" "c).Select(AddressOf Pt).ToArray()
         Assert.Equal(3, path.Length)
-        ' The map is centred on Initialize's point; north-east lies right and up.
-        Assert.Equal(centre, path(0))
-        Assert.True(path(1)(0) > centre(0) And path(1)(1) < centre(1))
-        Assert.Equal(centre, Pt(o(2)))
+        ' The path is drawn centred on it, north-east lies right and up; the base on the first point.
+        Assert.Equal(centre(0), path(1)(0), 6)
+        Assert.Equal(centre(0) * 2, path(0)(0) + path(2)(0), 6)
+        Assert.True(path(0)(0) < centre(0) And path(0)(1) > centre(1) And path(1)(1) < centre(1))
+        Assert.Equal(path(0), Pt(o(2)))
         Assert.Equal($"visible translate({o(1).Split(" "c)(1)}) 150", o(3))
         Assert.Equal($"translate({o(1).Split(" "c)(2)}) rotate(90)", o(4))
         Assert.Contains("lyrs=y&x=", o(5))
@@ -78,5 +83,10 @@ var pre = document.createElement('pre'); pre.id = 'out'; pre.textContent = out.j
         Assert.Equal(52.2, ll(0), 3)
         Assert.Equal(21.0, ll(1), 3)
         Assert.Equal("|0|hidden", o(8))
+        ' A path far from the map's first centre (Rio de Janeiro) and its base are drawn in view.
+        For Each p In o(9).Split(" "c).Select(AddressOf Pt)
+            Assert.InRange(p(0), 0, centre(0) * 2)
+            Assert.InRange(p(1), 0, centre(1) * 2)
+        Next
     End Sub
 End Class

@@ -51,6 +51,7 @@ Public Class MainWindowDeviceTests
         Dim ap = form.RTGraph.device
         Assert.Equal("AP", ap.myName)
         Assert.Same(ap, form.SimUDP.device)
+        Assert.Same(ap, form.Symulator.device)
         Dim osd = form.Routes.osd
         Assert.Equal("OSD", osd.myName)
 

@@ -207,9 +207,6 @@ Public Class MissionTests
             Dim m = Routes(host)
             m.osd = DeviceLayerTests.Connect("OSD", HID_connector.PRODUCT_ID_OSD)
             Dim r As New MissionRoute
-            For i As Integer = 1 To 5
-                r.points.Add(New Point(1000 * i, -2000 * i))
-            Next
             Answer(Of RouteDlg)(Sub(d)
                                     d.TxName.Text = "Alpha"
                                     d.AltNum.Value = 300
@@ -217,6 +214,23 @@ Public Class MissionTests
                                 End Sub)
             m.Edit(r)
             m.ListBox1.SelectedIndex = 0
+            ' Clicks on the map at its centre, 40 pixels east, then 40 south (23.4 m a pixel at zoom 12, 52.2 N).
+            Dim c As New Point(m.Map.Width \ 2, m.Map.Height \ 2)
+            For Each p As Point In {c, c + New Size(40, 0), c + New Size(40, 40)}
+                GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(m.Map, {New MouseEventArgs(MouseButtons.Left, 1, p.X, p.Y, 0)})
+            Next
+            Assert.Equal("Route Alpha, 300 m, 3 vertices", m.ListBox1.Items(0).ToString())
+            Assert.InRange(r.points(0).X, 21 * 600000 - 210, 21 * 600000 + 210)
+            Assert.InRange(r.points(0).Y, 52.2 * 600000 - 130, 52.2 * 600000 + 130)
+            Dim shown() As Decimal = Nothing
+            Answer(Of RouteDlg)(Sub(d)
+                                    shown = {d.VertNum.Value, d.RouteLen.Value}
+                                    d.Cancel_Button.PerformClick()
+                                End Sub)
+            m.Edit(r)
+            Check()
+            Assert.Equal(3D, shown(0))
+            Assert.InRange(shown(1), 1850D, 1900D)
             Answer(Of RouteSaveOSD)(Sub(d)
                                         d.ListBox1.SelectedIndex = 3
                                         d.OK_Button.PerformClick()
