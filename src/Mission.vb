@@ -120,10 +120,10 @@ Public Class Mission
         ListBox1.Items.Clear()
         ListBox1.Items.AddRange(items.ToArray())
         Map.routes = items.OfType(Of MissionRoute).ToList()
-        Map.Invalidate()
+        ShowSelected()
     End Sub
 
-    Private Sub ListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox1.SelectedIndexChanged
+    Private Sub ShowSelected() Handles ListBox1.SelectedIndexChanged
         Map.selected = TryCast(ListBox1.SelectedItem, MissionRoute)
         Map.Invalidate()
     End Sub

@@ -335,7 +335,8 @@ Public Class UDPDataManager
     End Sub
 
     Function Initialised() As Boolean
-        If sim Is Nothing Then
+        ' sim is shared by every manager (AirplaneData.sim): one whose Initialize never ran has no sender.
+        If sim Is Nothing Or sendingClient Is Nothing Then
             Return False
         End If
         If sim.vehicle Is Nothing Then

@@ -197,6 +197,10 @@ Public Class SymulatorUDPTests
         Try
             ' The airplane starts 100 m east of the base.
             Dim ap = Start(sim, 100)
+            ' The main window holds a second simulator on the same AP: not started, it stays idle.
+            Dim idle As New SymulatorUDP
+            sim.FindForm().Controls.Add(idle)
+            idle.SetDevice(sim.device)
             Assert.Equal(52.2, ap.Base(1) / 10000000.0, 6)
             Assert.Equal(21.0 - 100 * 0.000009 / Math.Cos(52.2 * Math.PI / 180), ap.Base(0) / 10000000.0, 6)
             Pump(0.3)
