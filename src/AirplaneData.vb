@@ -231,10 +231,10 @@ Public Module AirplaneData
         End Function
         ''' <summary>
         ''' The body is symmetric about its long X axis, so yaw always equals pitch. Example with
-        ''' shell, m=1, Lx=1, D=0.2: pitch = (1+0.04)/20 = 0.052, roll = 0.04/10 = 0.004.
+        ''' no shell, m=1, Lx=1, D=0.2: pitch = (1+0.04)/20 = 0.052, roll = 0.04/10 = 0.004.
         ''' </summary>
         Public Overrides Sub RecalcInertia()
-            If shell Then
+            If Not shell Then
                 inertia.pitch = (mass * ((Lx * Lx) + (D * D))) / 20
                 inertia.roll = (mass * (D * D)) / 10
             Else
@@ -776,7 +776,7 @@ Public Module AirplaneData
             throttle = 0
         End Sub
         Public Overrides Function ClassName() As String
-            Return "Simulation"
+            Return "Motor"
         End Function
 
     End Class
