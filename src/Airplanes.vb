@@ -22,7 +22,7 @@ Module Airplanes
         For i As Integer = 1 To segments
             Dim Rwing As New Shape.ShapeAirfoilDef("RWingSeg" & i.ToString)
             Dim Lwing As New Shape.ShapeAirfoilDef("LWingSeg" & i.ToString)
-            Dim segChord = chordRoot - (chordRoot - chordTip) * i / segments / 2
+            Dim segChord = chordRoot - (chordRoot - chordTip) * (i - 0.5) / segments
             With Rwing
                 .profile = profile
                 .length = winglen / segments
