@@ -113,8 +113,8 @@ Public Module AxisTransforms
     End Sub
 
     Public Sub ReverseRotateCoordinates(coordinates As AirplaneData.CoordinatesDef, deltaAngle As AirplaneData.AngleDef)
-        ' The angles are the same; only the letter order is reversed.
-        OrderRotate(coordinates.x, coordinates.y, coordinates.z, deltaAngle.pitch, deltaAngle.roll, deltaAngle.yaw, AxisTransforms.ReverseRotation(deltaAngle.sequence))
+        ' The angles are negated and the letter order is reversed.
+        OrderRotate(coordinates.x, coordinates.y, coordinates.z, -deltaAngle.pitch, -deltaAngle.roll, -deltaAngle.yaw, AxisTransforms.ReverseRotation(deltaAngle.sequence))
     End Sub
 
     ''' <summary>
