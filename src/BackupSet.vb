@@ -102,7 +102,7 @@ Module BackupSet
                         device.ReadAPI1_Long(CUInt(6000 + i))
                         If (device.api1_l0 And &HFFFF&) = i Then Exit Do
                         If k > 3 Then
-                            MessageBox.Show("Error reading settings")
+                            If msg Then MessageBox.Show("Error reading settings")
                             If ProgressBar IsNot Nothing Then ProgressBar.Value = 0
                             Return 0
                         End If
@@ -278,7 +278,7 @@ Module BackupSet
                                 mval = mbuf.GetNULong(0)
                                 If val <> mval Then
                                     MsgBox("Unequal! id=" + i.ToString)
-                                    ProgressBar.Value = 0
+                                    If ProgressBar IsNot Nothing Then ProgressBar.Value = 0
                                     Return 0
                                 End If
                             End If
@@ -349,6 +349,7 @@ Module BackupSet
 
         Dim i As Integer
         Dim data As ULong
+        Dim orig As ULong
 
         '==========Progress bar
         If ProgressBar IsNot Nothing Then
@@ -357,14 +358,14 @@ Module BackupSet
         End If
         '======================
 
-        SetEERAM(device, id, 0)
+        orig = GetEERAM(device, id)
         If SettingsBackup(device, fname, 0, ProgressBar) = 0 Then
             MsgBox("cannot backup settings!")
             Return 0
         End If
 
         ' SettingsBackup sets ProgressBar.Maximum to 768, so this loop tests the values 0 to 768.
-        For i = 0 To ProgressBar.Maximum
+        For i = 0 To 768
             If ProgressBar IsNot Nothing Then ProgressBar.Value = i
             ' Lets the UI process events once every 128 values, at i = 64, 192, 320 and so on.
             If (i And 127) = 64 Then Application.DoEvents()
@@ -377,7 +378,7 @@ Module BackupSet
             End If
         Next
         If ProgressBar IsNot Nothing Then ProgressBar.Value = 0
-        SetEERAM(device, id, 0)
+        SetEERAM(device, id, orig)
         ' Compare only, with wr = 0, so nothing is written back. This checks that every setting
         ' still matches the file taken before the test.
         If SettingsRestoreOrCompare(device, 0, fname, ProgressBar) = 0 Then

@@ -202,9 +202,10 @@ Public Class DeviceLayerTests
     Public Sub SettingsSelfTestPassesAndLeavesTheSettingsAsTheyWere()
         Dim osd = Connect("OSD")
         SetEERAM(osd, 3, 55)
+        SetEERAM(osd, 10, 9)
         Assert.Equal(1, SettingsTest(osd, 10, temp, New ToolStripProgressBar))
         Assert.Empty(answers.Seen)
-        Assert.Equal(0UL, GetEERAM(osd, 10))
+        Assert.Equal(9UL, GetEERAM(osd, 10))
         Assert.Equal(55UL, GetEERAM(osd, 3))
     End Sub
 
