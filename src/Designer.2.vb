@@ -138,7 +138,7 @@ Partial Public Class Designer
 		' loads nothing and shows no message.
 		Dim xmlStream As Stream = currentAssembly.GetManifestResourceStream(currentAssemblyName + "." + fname)
 		If xmlStream Is Nothing = False Then
-			Dim xmlStreamReader As StreamReader = New StreamReader(xmlStream)
+			Using xmlStreamReader As StreamReader = New StreamReader(xmlStream)
 
 			Try
 				resXml = New XmlDocument()
@@ -147,6 +147,7 @@ Partial Public Class Designer
 				MsgBox(ex.Message)
 				Return
 			End Try
+			End Using
 
 			ParseXML(resXml)
 		End If
@@ -164,6 +165,12 @@ Partial Public Class Designer
 			textXml.Load(fname)
 
 		Catch ex As XmlException
+			MsgBox(ex.Message)
+			Return
+		Catch ex As IOException
+			MsgBox(ex.Message)
+			Return
+		Catch ex As UnauthorizedAccessException
 			MsgBox(ex.Message)
 			Return
 		End Try
