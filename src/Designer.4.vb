@@ -773,11 +773,13 @@ Partial Public Class Designer
         MnName(2) = ""
         MnName(3) = ""
         MnName(4) = ""
+        MnName(5) = ""
         CheckBox0.Checked = False
         CheckBox1.Checked = False
         CheckBox2.Checked = False
         CheckBox3.Checked = False
         CheckBox4.Checked = False
+        CheckBox5.Checked = False
     End Sub
 
     Private Sub CBList1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CBList1.SelectedIndexChanged
