@@ -102,6 +102,7 @@ Public Class DeviceRegister
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            serial = ""
         End Try
 
         Return serial
