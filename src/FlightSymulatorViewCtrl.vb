@@ -4,8 +4,8 @@ Imports System.Reflection
 
 Public Class FlightSymulatorViewCtrl
 
-    Public latDeg As Double = 21.067877
-    Public lonDeg As Double = 52.248391
+    Public latDeg As Double = 52.248391
+    Public lonDeg As Double = 21.067877
     Public altMtr As Double = 0 ' absolute Mtr
     Public courseDeg As Double = 0
     Public speedKph As Double = 0
@@ -66,8 +66,9 @@ Public Class FlightSymulatorViewCtrl
             ' swallowed.
             Dim stream As Stream = a.GetManifestResourceStream(NS & ".SkyBoxEarth.html")
             If stream IsNot Nothing Then
-                Dim reader As StreamReader = New StreamReader(stream)
-                Webb.DocumentText = reader.ReadToEnd()
+                Using reader As StreamReader = New StreamReader(stream)
+                    Webb.DocumentText = reader.ReadToEnd()
+                End Using
             End If
         Catch
         End Try
