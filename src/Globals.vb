@@ -10,6 +10,7 @@ Public Module Globals
         Dim s = a.GetManifestResourceStream(NS & "." & pic)
         Dim ms = New IO.MemoryStream()
         s.CopyTo(ms)
+        s.Close()
         Dim imgData As String = Convert.ToBase64String(ms.ToArray)
         ms.Close()
         Return dataPrefix & imgData
