@@ -157,7 +157,7 @@ Public Class HID_connector
 
                 success = True
 
-                ' Registration happens only once per object. A failed attempt leaves the flag
+                ' Registration happens once until notifications are stopped. A failed attempt leaves the flag
                 ' False, so the next search tries again.
                 If (registeredForNotifications = False) Then
                     success = MyDeviceManagement.RegisterForDeviceNotifications(myDevicePathName, FrmMy.Handle, hidGuid, deviceNotificationHandle)
@@ -261,6 +261,7 @@ Public Class HID_connector
         End If
 
         MyDeviceManagement.StopReceivingDeviceNotifications(deviceNotificationHandle)
+        registeredForNotifications = False
 
         myDeviceDetected = False
 
@@ -413,6 +414,7 @@ Public Class HID_connector
         sema = True
         Dim read As Boolean = False
 
+        Try
         If (myHid.Capabilities.InputReportByteLength > 0) Then
             '  Set the size of the Input report buffer. 
             Array.Resize(inputReportBuffer, myHid.Capabilities.InputReportByteLength)
@@ -430,7 +432,9 @@ Public Class HID_connector
 
         End If
 
-        sema = False
+        Finally
+            sema = False
+        End Try
         Return read
 
     End Function
@@ -447,6 +451,7 @@ Public Class HID_connector
         Dim A0 As UInt32
         Dim sumdta As Int64
         Dim retMsg As String = "Done."
+        Dim hexOpen As Boolean = False
 
         Dim ccr As UInt64
 
@@ -464,6 +469,7 @@ Public Class HID_connector
             ' A row count of 0 ends the call without a message and before any command is sent.
             N_rows = FileHParser.OpenFile(flash)
             If N_rows = 0 Then Exit Sub
+            hexOpen = True
 
             hidbuf = New ReportBuf
             hidbuf.SetCmd(6)
@@ -582,9 +588,12 @@ Public Class HID_connector
                 Application.DoEvents()
             Loop
             FileHParser.CloseFile()
+            hexOpen = False
 
             If FileHParser.err <> 0 Then
                 MessageBox.Show("Error: " & FileHParser.err.ToString & vbCrLf & "Please try again.")
+                bar.Value = 0
+                Exit Sub
             End If
 
 
@@ -638,6 +647,8 @@ Public Class HID_connector
             MessageBox.Show(ex.Message & vbCrLf & "Addr=" & Hex(A0) & vbCrLf & "Please try again.")
             bar.Value = 0
             Exit Sub
+        Finally
+            If hexOpen Then FileHParser.CloseFile()
         End Try
 
         ' Every early Exit Sub skips this. The bar runs for about one second, 10 steps of 100 ms,
@@ -985,7 +996,7 @@ Public Class HID_connector
         hidbuf.AddByte(id)              ' string type (e.g. 2=Pilot, 0=P0 etc)
         hidbuf.AddByte(n)               ' length (always even)
 
-        For Each ch In tx
+        For Each ch In Left(tx, s)
             hidbuf.AddByte(Asc(ch))
         Next
 

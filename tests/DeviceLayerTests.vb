@@ -284,6 +284,18 @@ Public Class DeviceLayerTests
     End Sub
 
     <Fact>
+    Public Sub ARecordWithABadChecksumStopsTheUploadWithItsError()
+        Dim osd = Connect("OSD")
+        Dim txt = Path.ChangeExtension(temp, ".txt")
+        Dim bad = HexRecord(0, &H10, 9, 8, 7, 6)
+        File.WriteAllLines(txt, {":" & HexRecord(0, 0, Block), ":" & bad.Substring(0, bad.Length - 2) & "00", ":" & HexRecord(1, 0)})
+        answers.FileName = txt
+        osd.ProgramFromFile(New ToolStripProgressBar, 0, New DeviceRegister)
+        File.Delete(txt)
+        Assert.Equal({"Error: 2" & vbCrLf & "Please try again."}, answers.Seen)
+    End Sub
+
+    <Fact>
     Public Sub DataTheDeviceDidNotWriteShowsAChecksumError()
         Dim gs = Connect("GS")
         Dim fw = Path.ChangeExtension(temp, ".gs")
