@@ -53,7 +53,7 @@ Public Class Horizon
             If value > 180 Then value = 180
             If value < -180 Then value = -180
             mRollDeg = value
-            Me.Invalidate()
+            Me.Invalidate(True)
         End Set
     End Property
 
