@@ -1,7 +1,9 @@
 Public Class Level
-    Private m_value, epaMin, epaMax As Integer
+    Private m_value As Integer = 1500
+    Private epaMin, epaMax As Integer
     Private m_autoepa As Boolean
-    Private m_min, m_max As Integer
+    Private m_min As Integer = 800
+    Private m_max As Integer = 2300
 
     Public Property minEpa As Integer
         Get
@@ -83,9 +85,6 @@ Public Class Level
     End Property
 
     Private Sub Level_Load(sender As Object, e As EventArgs) Handles Me.Load
-        m_min = 800
-        m_max = 2300
-        m_value = 1500
         ClearEPA()
     End Sub
 
