@@ -61,9 +61,12 @@ Public Class MinMax
     End Property
 
     Private Sub MinMax_Load(sender As Object, e As EventArgs) Handles Me.Load
-        ' Replaces any range set before the control loads.
-        m_min = 1500
-        m_max = 1501
+        ' Sets a default range when none was set before the control loads.
+        If m_min = 0 AndAlso m_max = 0 Then
+            m_min = 1500
+            m_max = 1501
+        End If
+        Me.value = m_value
     End Sub
 
     Private Sub Panel1_Paint(sender As Object, e As PaintEventArgs) Handles Panel1.Paint
