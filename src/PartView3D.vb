@@ -162,6 +162,7 @@ Public Class PartView3D
                         Dim p2 = (ii + 1) Mod pf.pf.Count
                         p.graphics.DrawLine(pn, pf.pf(ii), pf.pf(p2))
                     Next
+                    pn.Dispose()
                 End If
             Else
                 Dim pn As New Pen(Color.Black)
@@ -178,6 +179,7 @@ Public Class PartView3D
                 End If
             End If
 
+            p.brush.Dispose()
         Next
 
         If viewAxis Then
@@ -202,7 +204,7 @@ Public Class PartView3D
             Dim vSiz As Double = 5 + 4 / zoom
 
             xy = matrix.Transform(centerOfGravity)
-            e.Graphics.FillEllipse(New SolidBrush(Color.Red), New Rectangle(-vSiz + xy.x, -vSiz + xy.y, vSiz + vSiz, vSiz + vSiz))
+            e.Graphics.FillEllipse(Brushes.Red, New Rectangle(-vSiz + xy.x, -vSiz + xy.y, vSiz + vSiz, vSiz + vSiz))
             For Each pb As Parts.PartBase In partlist
                 If pb Is selectedPart Then
                     p.pen = Pens.Red
@@ -212,6 +214,7 @@ Public Class PartView3D
                     p.brush = New SolidBrush(Color.FromArgb(64, 0, 255, 255))
                 End If
                 pb.PaintCG(2 + 1 / zoom, p)
+                p.brush.Dispose()
             Next
 
         End If
