@@ -90,9 +90,9 @@ Public Class Part_propulsion : Inherits PartBase
             .center.z = offsetz.value
             ' Rod about its centre, m*L*L/12, in g and mm: 120 g and 50 mm give 120*50*50/12 =
             ' 25000.
-            .inertia.pitch = weight.value * length.value * length.value / 12
+            .inertia.pitch = CDbl(weight.value) * length.value * length.value / 12
             ' Solid cylinder about its axis, m*r*r/2 with r = d/2, which is m*d*d/8.
-            .inertia.roll = weight.value * diameter.value * diameter.value / 8
+            .inertia.roll = CDbl(weight.value) * diameter.value * diameter.value / 8
             ' The unit is round about its axis, so yaw equals pitch.
             .inertia.yaw = .inertia.pitch
             Ci.roll = 12.0      'these are default values for polygon inertia that are 0
