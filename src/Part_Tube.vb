@@ -48,7 +48,7 @@ Public Class Part_Tube
             .center.z = offsetz.value
             ' Slender rod about its centre, m·L²/12. For example, 100 g and 400 mm give about
             ' 1,333,333 g·mm² before unit adjustment.
-            .inertia.pitch = weight.value * length.value * length.value / 12
+            .inertia.pitch = CDbl(weight.value) * length.value * length.value / 12
             ' Solid cylinder about its axis: m·r²/2 with r = d/2, which is m·d²/8.
             .inertia.roll = weight.value * diameter.value * diameter.value / 8
             .inertia.yaw = .inertia.pitch

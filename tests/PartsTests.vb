@@ -60,6 +60,13 @@ Public Class PartsTests
         ' A cone widening backwards has its centre in the rear half.
         Dim cone As New Part_Cone
         Assert.InRange(Parts.CalcCG({cone}).center.x, -200, -100)
+        ' The longest, heaviest tube and motor the editors allow: products beyond Integer.
+        Dim tube As New Part_Tube
+        tube.length.value = 3000 : tube.weight.value = 500
+        Assert.Equal(500 * 3000.0 ^ 2 / 12, Parts.CalcCG({tube}).inertia.pitch, 0)
+        Dim motor As New Part_propulsion
+        motor.length.value = 3000 : motor.diameter.value = 1000 : motor.weight.value = 3000
+        Assert.Equal(3000 * 1000.0 ^ 2 / 8, Parts.CalcCG({motor}).inertia.roll, 0)
     End Sub
 
     <Fact>
