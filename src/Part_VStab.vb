@@ -71,6 +71,7 @@ Public Class Part_VStab
             .inertia.yaw = v
             ' If any ratio throws, all three coefficients are zeroed together.
             Try
+                If .inertia.roll = 0 OrElse .inertia.pitch = 0 OrElse .inertia.yaw = 0 Then Throw New DivideByZeroException()
                 Ci.roll = .mass * length.value ^ 2 / .inertia.roll
                 Ci.pitch = .mass * length.value ^ 2 / .inertia.pitch
                 Ci.yaw = .mass * chordRoot.value ^ 2 / .inertia.yaw
