@@ -319,6 +319,8 @@ Public Sub PartsFromXML(ByVal doc As XmlDocument, ByVal partlist As List(Of Prop
                 newpart = VTailProperties()
             Case "Ellipsoid"
                 newpart = EllipsoidProperties()
+            Case Else
+                newpart = Nothing
         End Select
         If Not newpart Is Nothing Then
             newpart.FromXML(Node)
