@@ -102,7 +102,7 @@ Public Class PropertyList
             ' not rejected.
             .Minimum = min
             .Maximum = max
-            .Value = Constrain(value, min, max)
+            .Value = CDec(Math.Max(min, Math.Min(max, value)))
             .DecimalPlaces = dec
             AddControl(idx, label, num)
             ' The handler is attached after the initial value is set, so filling the panel raises
@@ -141,7 +141,12 @@ Public Class PropertyList
         yo = 2
         data = tbl
         ' Because the panel is cleared first, a Nothing table leaves it empty.
+        Dim old(Me.Controls.Count - 1) As Control
+        Me.Controls.CopyTo(old, 0)
         Me.Controls.Clear()
+        For Each c As Control In old
+            c.Dispose()
+        Next
         If data Is Nothing Then Exit Sub
         Dim prop As Integer = 0
         For Each row As DataRow In data.Rows
