@@ -245,8 +245,8 @@ Public Module Shape
 
             With massAndInertia
                 .center.CopyFrom(center)
-                If Shell Then
-                    ' Shell uses the factors /20 and /10, while solid uses /12 and /6. Yaw copies
+                If Not Shell Then
+                    ' Solid uses the factors /20 and /10, while shell uses /12 and /6. Yaw copies
                     ' pitch because the shape is symmetric about x.
                     .inertia.pitch = .mass * (Lx * Lx + D * D) / 20
                     .inertia.roll = .mass * (D * D) / 10
