@@ -156,6 +156,7 @@ Partial Public Class SymulatorUDP
                 dataManager.wind.y += (gust * Math.Sin(wHDnR))
 
                 Dim therm As Double = 0.0
+                dataManager.wind.z = 0.0
                 ' Both settings must be positive. The diameter check also keeps the division below
                 ' from being by zero.
                 If numThermMax.Value > 0 And numThermDiam.Value > 0 Then

@@ -148,6 +148,13 @@ Public Class SymulatorUDPTests
             sim.BtnPause.PerformClick()
             Pump(0.3)
             Assert.True(AirplaneData.sim.time > t)
+            ' A thermal lifts the airplane; set to zero, the lift goes with it.
+            sim.numThermMax.Value = 5
+            Pump(0.3)
+            Assert.True(AirplaneData.sim.wind.z < 0)
+            sim.numThermMax.Value = 0
+            Pump(0.3)
+            Assert.Equal(0.0, AirplaneData.sim.wind.z)
 
             sim.BtnStop.PerformClick()
             Assert.Equal("Start", sim.BtnStart.Text)
