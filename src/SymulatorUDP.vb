@@ -241,7 +241,7 @@ Partial Public Class SymulatorUDP
         thermlat = curlat
         thermDiam = CInt(numThermDiam.Value)
         WebBrowser1.Document.InvokeScript("SetThermal", New Object() {thermDiam, thermlat, thermLon, False})
-        SetUnits(curlat)
+        SetUnits(curlat * 600000)
 
     End Sub
 
