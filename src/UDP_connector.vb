@@ -2,6 +2,7 @@ Imports System.Net
 Imports System.Net.Sockets
 Imports System.Threading
 Imports System.Text
+Imports System.Globalization
 Imports VB = Microsoft.VisualBasic
 
 Module UDP_connector
@@ -52,14 +53,14 @@ Module UDP_connector
     End Function
     Public Function FieldDbl(key As String) As Double
         If fields.ContainsKey(key) Then
-            Return Double.Parse(fields(key))
+            Return Double.Parse(fields(key), CultureInfo.InvariantCulture)
         Else
             Return 0
         End If
     End Function
     Public Function FieldInt(key As String) As Integer
         If fields.ContainsKey(key) Then
-            Return Double.Parse(fields(key))
+            Return Double.Parse(fields(key), CultureInfo.InvariantCulture)
         Else
             Return 0
         End If
@@ -103,6 +104,7 @@ Module UDP_connector
     Private Sub Receiver()
 
         Dim remoteEndPoint As IPEndPoint = New IPEndPoint(IPAddress.Any, inputport)
+        Try
         While closing = False
             If receivingClient.Available = False Then Continue While
             Dim bytes As Byte() = receivingClient.Receive(remoteEndPoint)
@@ -112,30 +114,38 @@ Module UDP_connector
             For Each part In parts
                 Dim keyValue As String() = part.Split(":")
                 If keyValue.Length < 2 Then Continue For
+                SyncLock fields
                 Try
                     fields(keyValue(0)) = keyValue(1)
                 Catch ex As Exception
                     fields.Add(keyValue(0), keyValue(1))
                 End Try
+                End SyncLock
             Next
             received = received + 1
         End While
+        Catch ex As Exception When closing
+        End Try
     End Sub
 
     Public Sub SetField(name As String, value As String)
+        SyncLock fields
         Try
             fields(name) = value
         Catch eex As Exception
             fields.Add(name, value)
         End Try
+        End SyncLock
     End Sub
 
     Public Sub SendData()
         sent = sent + 1
         Dim str As String = "pack:" + sent.ToString
+        SyncLock fields
         For Each entry In fields
             str += "#" + entry.Key + ":" + entry.Value
         Next
+        End SyncLock
         Dim bytessend As Byte() = Encoding.ASCII.GetBytes(str)
         sendingClient.Send(bytessend, bytessend.Length)
     End Sub
