@@ -76,6 +76,7 @@ Public Class Part_V_Tail
             .center.y = 0
             ' If any division throws, all three ratios become zero.
             Try
+                If .inertia.roll = 0 OrElse .inertia.pitch = 0 OrElse .inertia.yaw = 0 Then Throw New DivideByZeroException()
                 Ci.roll = (.mass * length.value ^ 2) / .inertia.roll
                 Ci.pitch = (.mass * chordRoot.value ^ 2) / .inertia.pitch
                 Ci.yaw = (.mass * length.value ^ 2) / .inertia.yaw
@@ -146,8 +147,8 @@ Public Class Part_V_Tail
                 .length = GetMeters(length)
                 ' This is the mean chord minus the rudder: (0.15+0.10)/2-0.05 = 0.075 m.
                 .chord = (GetMeters(chordRoot) + GetMeters(chordTip)) / 2 - GetMeters(rudderChord)
-                ' With angle 110 this is -(45-55) degrees, so +10 degrees.
-                .orientation.roll = -(0.25 * Math.PI - GetRadians(angle) / 2)
+                ' With angle 110 this is -(90-55) degrees, so -35 degrees.
+                .orientation.roll = -(0.5 * Math.PI - GetRadians(angle) / 2)
                 .thickness = 0.005
             End With
             .airShapes.Add(.leftVTail)

@@ -118,6 +118,8 @@ Public Class PartsTests
         Dim tail As New Part_V_Tail
         tail.Build(plane)
         Assert.Equal(-plane.leftVTail.center.y, plane.rightVTail.center.y)
+        ' Panels 110 degrees apart each lean 35 degrees from level, as Recalc turns their mass.
+        Assert.Equal(AxisTransforms.Deg2Rad(-35), plane.leftVTail.orientation.roll, 9)
 
         For Each name In {"APC8x4E", "APC10x5E", "APC12x6E"}
             Dim motor As New Part_propulsion
