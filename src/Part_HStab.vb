@@ -74,6 +74,7 @@ Public Class Part_HStab
             .center.y = 0
 
             Try
+                If .inertia.roll = 0 OrElse .inertia.pitch = 0 Then Throw New DivideByZeroException()
                 Ci.roll = .mass * length.value ^ 2 / .inertia.roll
                 Ci.pitch = .mass * chordRoot.value ^ 2 / .inertia.pitch
                 Ci.yaw = Ci.roll
