@@ -165,7 +165,7 @@ Public Class PartView3D
                     pn.Dispose()
                 End If
             Else
-                Dim pn As New Pen(Color.Black)
+                Dim pn As Pen = Pens.Black
                 p.graphics.FillPolygon(p.brush, pf.pf)
                 If viewEdges Then
                     Dim nl As Integer = pf.nl
