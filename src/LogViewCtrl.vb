@@ -290,8 +290,9 @@ Public Class LogViewCtrl
             Dim rs As Stream = assembly.GetManifestResourceStream(startLocation & ".logmap_osm.html")
             ' Without the resource no page loads, and ready stays False.
             If Not rs Is Nothing Then
-                Dim read As StreamReader = New StreamReader(rs)
-                WebBrowser1.DocumentText = read.ReadToEnd
+                Using read As StreamReader = New StreamReader(rs)
+                    WebBrowser1.DocumentText = read.ReadToEnd
+                End Using
             End If
         Catch
             Return

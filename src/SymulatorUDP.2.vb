@@ -330,8 +330,9 @@ Partial Public Class SymulatorUDP
                 Dim strAppName As String = executingAssembly.GetName().Name.ToString()
                 Dim oStream As System.IO.Stream = executingAssembly.GetManifestResourceStream(strAppName & ".symulator_osm.html")
                 If Not (oStream Is Nothing) Then
-                    Dim sr As New System.IO.StreamReader(oStream)
-                    WebBrowser1.DocumentText = sr.ReadToEnd()
+                    Using sr As New System.IO.StreamReader(oStream)
+                        WebBrowser1.DocumentText = sr.ReadToEnd()
+                    End Using
                 End If
             Catch
 
