@@ -89,7 +89,7 @@ Public Class PropertyList
     ''' <summary>
     ''' Clamps val into min..max, so Constrain(12000, -9999, 9999) returns 9999.
     ''' </summary>
-    Public Function Constrain(val As Integer, min As Integer, max As Integer)
+    Public Function Constrain(val As Double, min As Double, max As Double)
         If val < min Then Return min
         If val > max Then Return max
         Return val
@@ -102,7 +102,7 @@ Public Class PropertyList
             ' not rejected.
             .Minimum = min
             .Maximum = max
-            .Value = CDec(Math.Max(min, Math.Min(max, value)))
+            .Value = Constrain(value, min, max)
             .DecimalPlaces = dec
             AddControl(idx, label, num)
             ' The handler is attached after the initial value is set, so filling the panel raises
