@@ -287,7 +287,8 @@ Public Class UDPDataManager
         sim.throttle(1) = throttle_cmd_norm1
         sim.wind = wind
         sim.dt = 0.001
-        For dtime = sim.dt To delta_T Step sim.dt
+        ' Half a step over the frame keeps the last step that summed steps overshoot.
+        For dtime = sim.dt To delta_T + sim.dt / 2 Step sim.dt
             SetDataLog("Time", sim.time, False)
             sim.DoSim()
         Next

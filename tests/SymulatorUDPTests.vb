@@ -139,6 +139,9 @@ Public Class SymulatorUDPTests
             Assert.InRange(BitConverter.ToInt32(state, 32) / 100.0 - AirplaneData.sim.vehicleGPS.amsl, -2, 2)
             ' The debug tab's log is fed.
             Assert.True(sim.DataLog.Rows.Count > 5)
+            ' Each frame is simulated to its end, so the flight's time keeps up with the frames'.
+            Dim frames = CType(GetType(SymulatorUDP).GetField("dataManager", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(sim), UDPDataManager)
+            Assert.Equal(frames.recTime.Value, AirplaneData.sim.time, 6)
 
             sim.BtnPause.PerformClick()
             Assert.Equal("Paused", sim.BtnPause.Text)
