@@ -274,16 +274,19 @@ Public Class PartDesigner
     End Sub
 
     Public Sub OpenVehicle(filename As String)
-        PartView.ResetTransform()
-        PartsFileName.Text = filename
-        PartListBox.Items.Clear()
-        partlist.Clear()
+        ' A file that does not load leaves the design and its file name as they were.
         Dim doc As New XmlDocument()
         Try
             doc.Load(filename)
         Catch ex As Exception
+            ' The simulator opens a designer with no vehicle file yet: that is no error.
+            If filename <> "" Then MessageBox.Show(ex.Message, "Open vehicle")
             Return
         End Try
+        PartView.ResetTransform()
+        PartsFileName.Text = filename
+        PartListBox.Items.Clear()
+        partlist.Clear()
         Parts.LoadPartsFromXML(doc, partlist)
         RecalcCG()
         For Each part In partlist

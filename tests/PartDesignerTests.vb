@@ -115,6 +115,16 @@ Public Class PartDesignerTests
             Assert.Equal("Wings Main", d2.PartListBox.GetItemText(d2.PartListBox.Items(0)))
             Assert.False(d2.changed)
 
+            ' A file that does not load is reported and leaves the design and its name alone.
+            Dim bad = TempFile()
+            IO.File.WriteAllText(bad, "not xml")
+            Dim answer As New DialogAnswer(d2, DialogResult.OK)
+            d2.OpenVehicle(bad)
+            IO.File.Delete(bad)
+            Assert.True(answer.answered)
+            Assert.Equal(3, d2.PartListBox.Items.Count)
+            Assert.Equal(file, d2.PartsFileName.Text)
+
             d2.PartsNew.PerformClick()
             Assert.Equal(0, d2.PartListBox.Items.Count)
             Assert.Equal("Mass: 0", d2.LabelMass.Text)
