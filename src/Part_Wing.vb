@@ -186,7 +186,7 @@ Public Class Part_Wing
                 .orientation.roll = -GetRadians(dihedral)
                 .center.z = GetMeters(offsetz) - .center.y * Math.Sin(GetRadians(dihedral))
                 .orientation.pitch = GetRadians(pitch)
-                .orientation.yaw = Math.Asin((GetMeters(chordRoot) - GetMeters(chordTip)) / 2 + GetMeters(sweptTip) / .length)
+                .orientation.yaw = Math.Asin(((GetMeters(chordRoot) - GetMeters(chordTip)) / 2 + GetMeters(sweptTip)) / .length)
             End With
             .airShapes.Add(.rightWing) 'add right wing
             '------------

@@ -109,6 +109,8 @@ Public Class PartsTests
         Assert.Equal(0.2, plane.rightWing.chord, 9)
         Assert.Equal(-plane.rightWing.orientation.roll, plane.leftWing.orientation.roll)
         Assert.Equal(AxisTransforms.Deg2Rad(-5), plane.rightWing.orientation.roll, 9)
+        ' Swept by half the chords' difference and the tip's sweep, over the half span.
+        Assert.Equal(Math.Asin((0.05 + 0.1) / 0.5), plane.rightWing.orientation.yaw, 9)
         Assert.Equal(-plane.rightAileron.center.y, plane.leftAileron.center.y)
         ' The aileron sits at the trailing edge, raised by the dihedral like the wing.
         Assert.Equal(-0.25, plane.rightAileron.center.x, 9)
