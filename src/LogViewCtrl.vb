@@ -102,13 +102,13 @@ Public Class LogViewCtrl
             ' A record that throws is skipped and not counted in firstLL.
             Try
                 entry = Me.log.logs(pos)
-                ' Records with a zero coordinate are not drawn. firstLL counts them, so the map
-                ' index is the record index minus firstLL.
+                ' Records with a zero coordinate are not drawn. firstLL counts those before the
+                ' first drawn one; the slider's map index counts the drawn records.
                 If entry.fields(0).value <> 0 And entry.fields(1).value <> 0 Then
                     Dim Lat = ((entry.fields(1).value * 10) / 6)
                     Dim Lon = ((entry.fields(0).value * 10) / 6)
                     WebBrowser1.Document.InvokeScript("AddLocation", New Object() {Lon / 1000000, Lat / 1000000})
-                Else
+                ElseIf pos = firstLL Then
                     firstLL += 1
                 End If
             Catch
@@ -201,7 +201,9 @@ Public Class LogViewCtrl
         If log Is Nothing Then Return
         If Not TrackBar1.Value < log.Size Then Return
         If ready And TrackBar1.Value >= firstLL Then
-            WebBrowser1.Document.InvokeScript("MovePlane", New Object() {TrackBar1.Value - firstLL, 0})
+            ' The plane goes to the last drawn record up to the slider's, as a gap has no point.
+            Dim drawn As Integer = log.logs.Take(TrackBar1.Value + 1).Count(Function(r) r IsNot Nothing AndAlso r.fields(0).value <> 0 And r.fields(1).value <> 0)
+            WebBrowser1.Document.InvokeScript("MovePlane", New Object() {drawn - 1, 0})
         End If
         fillProp(log.logs(TrackBar1.Value))
     End Sub
